@@ -1,0 +1,100 @@
+''' <summary>
+''' Adds a purchase when Tag is empty. Otherwise it edits the tblLicenses row whose RecordNo is in
+''' Tag. For an edit the caller sets Tag and fills the fields before showing.
+''' </summary>
+Public Class frmNewLic
+    ''' <summary>
+    ''' This connection string is fixed and does not use the registry DataSource that LicPurchList
+    ''' and DenialList read.
+    ''' </summary>
+    Private ConnectionString As String = "Integrated Security=SSPI;Initial Catalog=Welvelia;Data Source=.\sqlExpress;" 'if not integrated security add 'uid=<user name>;pwd=<password>; 
+
+
+    Private Sub SaveLic()
+        Dim myCommand As SqlClient.SqlCommand
+        Dim myConnection As SqlClient.SqlConnection
+        Dim SQLExpression As String
+        Dim myConnection2 As SqlClient.SqlConnection
+        Dim myCommand2 As SqlClient.SqlCommand
+        Dim NewRecordNo As Long
+        Dim strSQL As String
+
+
+        If Me.Tag = "" Then
+            SQLExpression = "insert into tblLicenses " & _
+                "(Supplier, NoOfLicenses,PurchaseDate,Comments,RegisteredAppNo) " & _
+                "Values (@Supplier, @NoOfLicenses, @PurchaseDate, @Comments, @RegisteredAppNo)"
+
+
+            myConnection = New SqlClient.SqlConnection(ConnectionString)
+            myCommand = New SqlClient.SqlCommand(SQLExpression, myConnection)
+            myCommand.Parameters.AddWithValue("@Supplier", Trim(Me.txtSupplier.Text))
+            ' Val reads leading digits and gives 0 for non-numeric text: "12abc" gives 12 and ""
+            ' gives 0. txtQty accepts six characters, so the most is 999999.
+            myCommand.Parameters.AddWithValue("@NoOfLicenses", Val(Trim(Me.txtQty.Text)))
+            ' The date is stored as long-date text in the current regional format, so the same day
+            ' is written differently on machines with other settings.
+            myCommand.Parameters.AddWithValue("@PurchaseDate", FormatDateTime(Trim(Me.dtPurchDate.Value), DateFormat.LongDate))
+            myCommand.Parameters.AddWithValue("@Comments", Trim(Me.txtComments.Text))
+            ' Comes from the Tag of the frmMaintainLic default instance, which must hold the
+            ' application number before saving.
+            myCommand.Parameters.AddWithValue("@RegisteredAppNo", Trim(frmMaintainLic.Tag))
+          
+            myConnection.Open()
+            myCommand.ExecuteNonQuery()
+            myConnection.Close()
+        Else 'update
+            strSQL = "update tblLicenses set " & _
+                        "Supplier=@Supplier, " & _
+                        "NoOfLicenses=@NoOfLicenses, " & _
+                        "Comments=@Comments, " & _
+                        "PurchaseDate=@PurchaseDate " & _
+                        "where RecordNo=@RecordNo"
+
+            myConnection2 = New SqlClient.SqlConnection(ConnectionString)
+            myCommand2 = New SqlClient.SqlCommand(strSQL, myConnection2)
+            myCommand2.Parameters.AddWithValue("@Supplier", Trim(Me.txtSupplier.Text))
+            myCommand2.Parameters.AddWithValue("@NoOfLicenses", Val(Trim(Me.txtQty.Text)))
+            myCommand2.Parameters.AddWithValue("@Comments", Trim(Me.txtComments.Text))
+            myCommand2.Parameters.AddWithValue("@PurchaseDate", FormatDateTime(Trim(Me.dtPurchDate.Value), DateFormat.LongDate))
+            myCommand2.Parameters.AddWithValue("@RecordNo", Trim(Me.Tag))
+
+            myConnection2.Open()
+            NewRecordNo = myCommand2.ExecuteScalar()
+            myConnection2.Close()
+            ' Back to insert mode, so a reused instance does not update the same row again.
+            Me.Tag = ""
+        End If
+
+        Me.Close()
+
+    End Sub
+
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        ' Set before saving so a modal ShowDialog ends with OK once this handler returns.
+        Me.DialogResult = Windows.Forms.DialogResult.OK
+        SaveLic()
+        Me.Tag = ""
+        Me.Close()
+    End Sub
+
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+
+    Private Sub fmrNewLic_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' In edit mode the fields keep what the caller filled in. dtPurchDate is never reset here
+        ' and keeps its previous value on a reused instance.
+        If Me.Tag = "" Then
+            Me.txtQty.Text = ""
+            Me.txtComments.Text = ""
+            Me.txtSupplier.Text = ""
+        End If
+
+    End Sub
+
+    Private Sub txtQty_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtQty.TextChanged
+
+    End Sub
+End Class
