@@ -723,4 +723,83 @@ Partial Public Class frmSoftwareMetering
         screenresize()
 
     End Sub
+
+    'fills the registered app list, suite members only when Show Suite Elements is ticked
+    Private Sub refresh_apps()
+        lstRegApps.Items.Clear()
+        Dim conn As New SqlConnection(ConnectionString)
+        Dim strsql As String = "select AppNo, Description, Manufacturer from tblRegisteredApps"
+        If chkSuite.Checked = False Then strsql = strsql & " where (parentAppno='' or parentappno is null)"
+        Dim cmd As SqlCommand = New SqlCommand(strsql, conn)
+        Try
+            conn.Open()
+            Dim dr As SqlDataReader = cmd.ExecuteReader()
+            Do While dr.Read()
+                Dim AppNo As String = Trim(dr.GetValue(0))
+                Dim licItem As New ListViewItem(Trim(dr.GetValue(1)))
+                licItem.SubItems.Add(Trim(dr.GetValue(2)))
+                licItem.SubItems.Add(GetLicCount(AppNo))
+                licItem.SubItems.Add(GetMeterCount(AppNo))
+                licItem.SubItems.Add(GetAuditCount(AppNo))
+                licItem.SubItems.Add(AppNo)
+                lstRegApps.Items.Add(licItem)
+            Loop
+        Catch ex As Exception
+            MsgBox("Unable to enumerate registered apps. " & ex.Message)
+        Finally
+            conn.Close()
+        End Try
+    End Sub
+
+    'runs a count query for one app, 0 when there is nothing to count
+    Private Function GetAppCount(ByVal sSQL As String, ByVal AppNo As String) As Long
+        Dim conn As New SqlConnection(ConnectionString)
+        Dim cmd As SqlCommand = New SqlCommand(sSQL, conn)
+        cmd.Parameters.AddWithValue("@AppNo", Trim$(AppNo))
+        Try
+            conn.Open()
+            Dim result As Object = cmd.ExecuteScalar()
+            If IsDBNull(result) OrElse result Is Nothing Then Return 0
+            Return CType(result, Long)
+        Catch ex As Exception
+            Return 0
+        Finally
+            conn.Close()
+        End Try
+    End Function
+
+    Private Function GetLicCount(ByVal AppNo As String) As Long
+        Return GetAppCount("SELECT sum(NoOfLicenses) FROM tblLicenses WHERE RegisteredAppNo = @AppNo", AppNo)
+    End Function
+
+    Private Function GetMeterCount(ByVal AppNo As String) As Long
+        Return GetAppCount("SELECT count(distinct WorkstationName) FROM tblRegisteredUsage WHERE AppNo = @AppNo", AppNo)
+    End Function
+
+    Private Function GetAuditCount(ByVal AppNo As String) As Long
+        Return GetAppCount("SELECT count(distinct a.WorkstationName) FROM tblAudit a, tblRegisteredApps r WHERE r.AppNo = @AppNo and r.InvName <> '' and a.AppName = r.InvName and a.RemovedDate is null", AppNo)
+    End Function
+
+    'unlinks the suite members of an app, the members stay registered
+    Private Sub DeleteChildren(ByVal AppNo As String)
+        Dim conn As New SqlConnection(ConnectionString)
+        Dim cmd As SqlCommand = New SqlCommand("Update tblRegisteredApps set ParentAppNo='' where ParentAppNo=@AppNo", conn)
+        cmd.Parameters.AddWithValue("@AppNo", Trim$(AppNo))
+        conn.Open()
+        cmd.ExecuteNonQuery()
+        conn.Close()
+    End Sub
+
+    'deletes the app and all its usage data
+    Private Sub DeleteRegApp(ByVal AppNo As String)
+        Dim conn As New SqlConnection(ConnectionString)
+        Dim cmd As SqlCommand = New SqlCommand("Delete from tblRegisteredApps where AppNo=@AppNo", conn)
+        cmd.Parameters.AddWithValue("@AppNo", Trim$(AppNo))
+        Dim cmd2 As SqlCommand = New SqlCommand("Delete from tblRegisteredUsage where AppNo=@AppNo", conn)
+        cmd2.Parameters.AddWithValue("@AppNo", Trim$(AppNo))
+        conn.Open()
+        cmd.ExecuteNonQuery()
+        cmd2.ExecuteNonQuery()
+        conn.Close()
+    End Sub
 End Class
