@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 Public Class frmEditCostCentre
-    Dim ConnectionString As String = "Integrated Security=SSPI;Initial Catalog=Welvelia;Data Source=.\sqlExpress;"
+    Dim ConnectionString As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server\", "DataSource", "")
     ''' <summary>
     ''' Tag must hold the cost centre's RecordNo before the form is shown; every query here keys on
     ''' it.

@@ -14,7 +14,7 @@ Public Class frmFinalSetup
 
         If rdoDB.Checked Then
             DataSource = "Integrated Security=SSPI;Data Source=.\SQLExpress;"
-            datapath = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server\", "Filepath", "")
+            datapath = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server\", "FilePath", "")
         Else
             Dim builder As New SqlConnectionStringBuilder()
             builder.DataSource = Trim(txtDBServer.Text)
@@ -38,9 +38,8 @@ Public Class frmFinalSetup
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server\", "DataSource", DataSource)
         CreateDB(DataSource, datapath)
 
-        ' CreateDB writes "dbCreated". Registry value names are case-insensitive, so this read
-        ' finds it. The form closes only when that value is non-empty.
-        Dim CheckDBExists As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server\", "dbcreated", "")
+        ' CreateDB writes "dbCreated". The form closes only when that value is non-empty.
+        Dim CheckDBExists As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server\", "dbCreated", "")
         If CheckDBExists = "" Then Exit Sub
         Me.Close()
     End Sub
@@ -138,7 +137,7 @@ Public Class frmFinalSetup
         Sql1 = "CREATE TABLE [dbo].[tblTempDetailedReport]([RecNo] [bigint] IDENTITY(1,1) NOT NULL,[AppNo] [int] NULL,[startTime] [datetime] NULL,[EndTime] [datetime] NULL,[FileName] [varchar](255) NULL,[WorkstationName] [varchar](48) NULL,[UserName] [varchar](255) NULL, [AppName] [varchar](255) NULL)"
         SQLExecQry(Sql1, Datasource2)
 
-        Dim FilePath As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server\", "Filepath", "")
+        Dim FilePath As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server\", "FilePath", "")
         ' This drops one trailing backslash, so "C:\EM\" becomes "C:\EM\data" rather than
         ' "C:\EM\\data".
         If Mid(FilePath, Len(FilePath), 1) = "\" Then

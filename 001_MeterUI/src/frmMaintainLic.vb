@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 Public Class frmMaintainLic
-    Dim ConnectionString As String = "Integrated Security=SSPI;Initial Catalog=Welvelia;Data Source=.\sqlExpress;" 'set connection string
+    Dim ConnectionString As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server\", "DataSource", "") 'set connection string
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
         Dim Index As Integer
         If lstLic.SelectedItems.Count > 0 Then

@@ -3,11 +3,7 @@
 ''' Tag. For an edit the caller sets Tag and fills the fields before showing.
 ''' </summary>
 Public Class frmNewLic
-    ''' <summary>
-    ''' This connection string is fixed and does not use the registry DataSource that LicPurchList
-    ''' and DenialList read.
-    ''' </summary>
-    Private ConnectionString As String = "Integrated Security=SSPI;Initial Catalog=Welvelia;Data Source=.\sqlExpress;" 'if not integrated security add 'uid=<user name>;pwd=<password>; 
+    Private ConnectionString As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server\", "DataSource", "")
 
 
     Private Sub SaveLic()

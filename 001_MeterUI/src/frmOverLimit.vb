@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 Public Class frmOverLimit
-    Dim ConnectionString As String = "Integrated Security=SSPI;Initial Catalog=Welvelia;Data Source=.\sqlExpress;"
+    Dim ConnectionString As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server\", "DataSource", "")
     Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.Click
 
     End Sub
@@ -11,9 +11,9 @@ Public Class frmOverLimit
     End Sub
 
     Private Sub frmOverLimit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        refresh_wkstn()
         lblwkstn.Text = "Active Workstations :" & lstWkstn.Items.Count
         lblLic.Text = "Licensed Users :" & Me.Tag
-        refresh_wkstn()
     End Sub
 
     ''' <summary>

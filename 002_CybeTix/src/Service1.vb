@@ -61,7 +61,7 @@ Public Class Service1
 
 
 #Region " Declarations "
-    Dim connectionstring As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server", "Datasource", "")
+    Dim connectionstring As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server", "DataSource", "")
     ''' <summary>
     ''' True only while the worker sleeps. OnStop waits for it before aborting the thread.
     ''' </summary>

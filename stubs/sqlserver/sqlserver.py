@@ -12,7 +12,7 @@ SQL Server behaviour kept: string comparison ignores case (the default collation
 converted to a datetime or bit column's type on insert and update, and a text that is not a date is
 refused with SQL Server's conversion error 241; a wrong login gets error 18456.
 """
-import argparse, datetime, os, re, socket, socketserver, sqlite3, struct, threading
+import argparse, datetime, os, re, socket, socketserver, sqlite3, struct, threading, time
 
 ARGS = None
 COLLATION = bytes([0x09, 0x04, 0xD0, 0x00, 0x34])  # Latin1_General_CI_AS
@@ -150,7 +150,7 @@ def create_table(sql):
     cols.append(cur)
     out, triggers = [], []
     for c in cols:
-        c = c.strip()
+        c = re.sub(r'^(\S+\s+\w+)\s+\(', r'\1(', c.strip())
         parts = c.split()
         if len(parts) < 2:
             out.append(c)
@@ -188,10 +188,24 @@ def open_db(name):
     return conn
 
 
+IN_USE = {}
+IN_USE_LOCK = threading.Lock()
+
+
 class Session:
     def __init__(self, database):
         self.database = database or 'master'
         self.db = open_db(self.database)
+        self.use(+1)
+
+    def use(self, step):
+        with IN_USE_LOCK:
+            key = self.database.lower()
+            IN_USE[key] = IN_USE.get(key, 0) + step
+
+    def close(self):
+        self.use(-1)
+        self.db.close()
 
     def execute(self, sql, params=()):
         """Runs one statement; returns (columns, rows, rowcount) with columns None for no result set."""
@@ -216,8 +230,10 @@ class Session:
             return None, [], -1
         m = re.match(r'USE\s+\[?(\w+)\]?$', text, re.I)
         if m:
-            self.db = open_db(m.group(1))
-            self.database = m.group(1)
+            db = open_db(m.group(1))
+            self.close()
+            self.db, self.database = db, m.group(1)
+            self.use(+1)
             return None, [], -1
         triggers = []
         if re.match(r'CREATE\s+TABLE', text, re.I):
@@ -247,7 +263,11 @@ class Session:
             raise SqlError(102, msg, 15)
 
     def drop(self, name):
-        if name.lower() == self.database.lower():
+        for _ in range(20):  # a connection the client has just closed may still be ending
+            if not IN_USE.get(name.lower()):
+                break
+            time.sleep(0.1)
+        else:
             raise SqlError(3702, "Cannot drop database \"%s\" because it is currently in use." % name)
         for suffix in ('', '-wal', '-shm'):
             if os.path.exists(db_path(name) + suffix):
@@ -556,6 +576,10 @@ class Handler(socketserver.BaseRequestHandler):
                     self.send_message(done(0xFD, 0))
             except (ConnectionError, OSError):
                 return
+
+    def finish(self):
+        if self.session is not None:
+            self.session.close()
 
     def prelogin(self):
         opts = [(0x00, bytes([15, 0, 0x07, 0xD0, 0, 0])), (0x01, b'\x02'), (0x02, b'\x00'), (0x03, b''), (0x04, b'\x00')]
