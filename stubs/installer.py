@@ -4,7 +4,9 @@
 It does what the installer does before the programs run: writes the Server key's FilePath (the
 install folder), UNCServerPath and InstallComplete=True into Mono's registry (the folder that
 MONO_REGISTRY_PATH names, else /etc/mono/registry), and creates <FilePath>/data/ToClient with an
-empty MeterIgnore.in, data/FromClient and data/Processed.
+empty MeterIgnore.in, data/FromClient and data/Processed. The programs spell some of these names
+in other cases (Data, toClient, meterignore.in), which Windows does not tell apart; links under
+those spellings give Mono's case-sensitive file system the same answer.
 
     python3 installer.py INSTALL_FOLDER [UNC_SERVER_PATH]
 """
@@ -34,6 +36,9 @@ def main():
     ignore = os.path.join(folder, 'data', 'ToClient', 'MeterIgnore.in')
     if not os.path.exists(ignore):
         open(ignore, 'w').close()
+    for link, target in (('Data', 'data'), ('data/toClient', 'ToClient'), ('data/ToClient/meterignore.in', 'MeterIgnore.in')):
+        if not os.path.lexists(os.path.join(folder, link)):
+            os.symlink(target, os.path.join(folder, link))
     set_values({'FilePath': folder, 'UNCServerPath': unc, 'InstallComplete': 'True'})
 
 

@@ -33,6 +33,8 @@ class SqlError(Exception):
 def to_datetime(text):
     """SQL Server's conversion of a character string to datetime, or error 241."""
     s = text.strip()
+    if s == '':
+        return EPOCH
     s = re.sub(r'^[A-Za-z]+day,?\s+', '', s)  # a leading weekday name
     for f in DATE_FORMATS:
         try:
@@ -101,8 +103,6 @@ def conv_bit(b):
         return b.decode('utf-8', 'replace')
 
 
-for name in ('INT', 'INTEGER', 'SMALLINT', 'TINYINT'):
-    sqlite3.register_converter(name, conv_int(int))
 sqlite3.register_converter('BIGINT', conv_int(BigInt))
 sqlite3.register_converter('DATETIME', conv_datetime)
 sqlite3.register_converter('BIT', conv_bit)

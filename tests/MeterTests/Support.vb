@@ -59,7 +59,12 @@ Public Module Support
 
     ''' <summary>Calls a form's private handler or member as its event or caller would.</summary>
     Public Function Handler(ByVal Target As Object, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
-        Dim method As MethodInfo = Target.GetType().GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Dim owner As Type = Target.GetType()
+        Dim method As MethodInfo = owner.GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Do While method Is Nothing
+            owner = owner.BaseType
+            method = owner.GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Loop
         If Args.Length = 0 AndAlso method.GetParameters().Length = 2 Then Args = {Nothing, EventArgs.Empty}
         Try
             Return method.Invoke(Target, Args)
@@ -92,7 +97,7 @@ Public Class Dialogs
     Public Sub New(ByVal Answer As Action(Of Form))
         Me.Answer = Answer
         For Each f As Form In Application.OpenForms
-            Known.Add(f)
+            If f.Modal Then Known.Add(f)
         Next
         Poll = New Threading.Timer(AddressOf Look, Nothing, 150, 150)
     End Sub
@@ -105,14 +110,27 @@ Public Class Dialogs
         Try
             For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                 If f.Visible AndAlso f.Modal AndAlso Known.Add(f) Then
+                    AddHandler f.FormClosed, Sub() Known.Remove(f)
                     Dim field As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                     SyncLock Seen
                         Seen.Add(If(field Is Nothing, f.Text, CStr(field.GetValue(f))))
                     End SyncLock
-                    f.BeginInvoke(Sub() Answer(f))
+                    f.BeginInvoke(Sub() Reply(f))
                 End If
             Next
-        Catch ex As InvalidOperationException
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ' a failed answer is kept in Seen and closes the window, so the test fails instead of waiting
+    Private Sub Reply(ByVal f As Form)
+        Try
+            Answer(f)
+        Catch ex As Exception
+            SyncLock Seen
+                Seen.Add("error: " & ex.Message)
+            End SyncLock
+            f.Close()
         End Try
     End Sub
 
