@@ -306,6 +306,79 @@ Public Class Service1
 
         Dim RunIntersite As Boolean = True
 
+        ' The parent site is the SQL Server named in IntersiteParent, reached with this site's login
+        ' and catalog.
+        Dim ParentBuilder As New SqlClient.SqlConnectionStringBuilder(connectionstring)
+        ParentBuilder.DataSource = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server\", "IntersiteParent", "")
+        Dim ParentCon As New SqlClient.SqlConnection(ParentBuilder.ConnectionString)
+        Try
+            ParentCon.Open()
+        Catch ex As Exception
+            My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - Unable to reach intersite parent " & ParentBuilder.DataSource & ". " & ex.Message & vbCrLf, True)
+            Exit Sub
+        End Try
+        Try
+            ' Finished usage only (EndTime set) that has not been sent before (ReplFlag NULL).
+            SendIntersite(ParentCon, "Select RecordNo, ProcName, Lang, Ver, starttime, endTime, Manufacturer, AppName, UserName, PID, FileName, ProductName, WorkstationName, OriginalExeName from tblUnRegisteredUsage where EndTime is not null and ReplFlag is null", "tblUnRegisteredUsage", "RecordNo")
+            ' A registered run goes to the parent's app with the same Exe, Lang and Ver; a run
+            ' whose app the parent lacks stays unsent and is tried again next time.
+            SendIntersite(ParentCon, "Select u.Recordno, a.Exe, a.Lang, a.Ver, u.startTime, u.EndTime, u.PID, u.FileName, u.WorkstationName, u.UserName from tblRegisteredUsage u, tblRegisteredApps a where u.AppNo = a.AppNo and u.EndTime is not null and u.ReplFlag is null", "tblRegisteredUsage", "Recordno")
+        Catch ex As Exception
+            My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - Unable to complete intersite. " & ex.Message & vbCrLf, True)
+        End Try
+        ParentCon.Close()
+
+    End Sub
+
+    ''' <summary>
+    ''' Copies the rows strSqlSel reads here into the same table at the parent, then sets ReplFlag=1
+    ''' on each row sent. The first column is the row's key here; the rest are copied by name,
+    ''' except that Exe, Lang and Ver of a registered run name the parent's app.
+    ''' </summary>
+    Private Sub SendIntersite(ByVal ParentCon As SqlClient.SqlConnection, ByVal strSqlSel As String, ByVal Table As String, ByVal KeyName As String)
+        Dim Rows As New List(Of Object())
+        Dim Names As New List(Of String)
+        Dim sqlCon As New SqlClient.SqlConnection(connectionstring)
+        Dim sqlSel As New SqlClient.SqlCommand(strSqlSel, sqlCon)
+        sqlCon.Open()
+        Dim reader As SqlClient.SqlDataReader = sqlSel.ExecuteReader()
+        For i As Integer = 1 To reader.FieldCount - 1
+            Names.Add(reader.GetName(i))
+        Next
+        Do While reader.Read
+            Dim Values(reader.FieldCount - 1) As Object
+            reader.GetValues(Values)
+            Rows.Add(Values)
+        Loop
+        sqlCon.Close()
+
+        For Each Values As Object() In Rows
+            Dim Columns As New List(Of String)(Names)
+            Dim sqlIns As New SqlClient.SqlCommand("", ParentCon)
+            For i As Integer = 1 To Values.Length - 1
+                sqlIns.Parameters.AddWithValue("@" & Names(i - 1), Values(i))
+            Next
+            If Table = "tblRegisteredUsage" Then
+                Dim sqlApp As New SqlClient.SqlCommand("Select Appno from tblRegisteredApps Where Exe=@Exe and lang=@Lang and ver=@Ver", ParentCon)
+                sqlApp.Parameters.AddWithValue("@Exe", Values(1))
+                sqlApp.Parameters.AddWithValue("@Lang", Values(2))
+                sqlApp.Parameters.AddWithValue("@Ver", Values(3))
+                Dim ParentAppNo As Object = sqlApp.ExecuteScalar()
+                If ParentAppNo Is Nothing OrElse IsDBNull(ParentAppNo) Then Continue For
+                Columns.RemoveRange(0, 3)
+                Columns.Insert(0, "AppNo")
+                sqlIns.Parameters.AddWithValue("@AppNo", ParentAppNo)
+            End If
+            sqlIns.CommandText = "Insert into " & Table & " (ImportingFlag, " & String.Join(", ", Columns) & ") Values (0, @" & String.Join(", @", Columns) & ")"
+            sqlIns.ExecuteNonQuery()
+
+            Dim sqlUpd As New SqlClient.SqlCommand("Update " & Table & " set ReplFlag=1 where " & KeyName & "=@Key", sqlCon)
+            sqlUpd.Parameters.AddWithValue("@Key", Values(0))
+            sqlCon.Open()
+            sqlUpd.ExecuteNonQuery()
+            sqlCon.Close()
+            If Debug Then My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - Intersite sent " & Table & " row " & Values(0) & vbCrLf, True)
+        Next
     End Sub
 
     ''' <summary>
