@@ -175,9 +175,9 @@ Public Class frmFinalSetup
 
         Dim SqlConn1 As New SqlConnection(connString)
         Dim SqlCmd1 As New SqlCommand(Sql, SqlConn1)
-        SqlConn1.Open()
 
         Try
+            SqlConn1.Open()
             SqlCmd1.ExecuteNonQuery()
         Catch Sqle As SqlException
             MessageBox.Show(Sqle.Message.ToString)

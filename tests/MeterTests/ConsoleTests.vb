@@ -4,10 +4,9 @@ Imports MeterUI
 Public Class StartTests
     <Fact>
     Public Sub SetupCreatesTheDatabaseAndAWrongPasswordGetsTheLoginFailure()
-        Dim ex = Assert.Throws(Of SqlException)(Sub() SetupDatabase(Env("TEST_SQL_SERVER"), "wrong"))
-        Assert.Equal(18456, ex.Number)
+        Assert.Equal({"Login failed for user 'sa'."}, SetupDatabase(Env("TEST_SQL_SERVER"), "wrong").Select(Function(m) m.Split(vbLf)(0)))
         Assert.Equal("", Registry.GetValue(ServerKey, "dbCreated", ""))
-        SetupDatabase(Env("TEST_SQL_SERVER"), Env("TEST_SQL_PASSWORD"))
+        Assert.Empty(SetupDatabase(Env("TEST_SQL_SERVER"), Env("TEST_SQL_PASSWORD")))
         Assert.Equal("1", Registry.GetValue(ServerKey, "dbCreated", ""))
         Assert.Contains("Initial Catalog=Welvelia;", ConnectionString())
         For Each table In {"tblSysUser", "tblInvUsage", "tblSysWorkstation", "tblSysSettings", "tblUnregisteredUsage", "tblRegisteredApps", "tblLicenses", "tblAudit", "tblRegisteredUsage", "tblSysCostCentre", "tblSysUserCostCentreLink", "tblTempOverReport", "tblDenial", "tblTempDetailedReport"}

@@ -111,7 +111,7 @@ Public Class ServiceTests
     <Fact>
     Public Sub IntersiteSendsFinishedUsageOnceAndKeepsRowsWhoseAppTheParentLacks()
         Dim here As String = ConnectionString()
-        SetupDatabase(Env("TEST_SQL_SERVER2"), Env("TEST_SQL_PASSWORD"))
+        Assert.Empty(SetupDatabase(Env("TEST_SQL_SERVER2"), Env("TEST_SQL_PASSWORD")))
         Sql("insert into tblRegisteredApps (Description, Exe, Lang, Ver, ParentAppNo) values ('Filler', 'f.exe', '', '', ''), ('Word at parent', 'winword.exe', 'EN', '14', '')")
         Dim parentWord = Sql("select AppNo from tblRegisteredApps where Exe='winword.exe'")
         Dim parent As String = ConnectionString()

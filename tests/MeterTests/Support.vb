@@ -13,7 +13,8 @@ Public Module Support
         Return Environment.GetEnvironmentVariable(Name)
     End Function
 
-    Public Sub SetupDatabase(ByVal Server As String, ByVal Password As String)
+    ''' <summary>The setup dialog's OK with the server option; gives the messages it showed.</summary>
+    Public Function SetupDatabase(ByVal Server As String, ByVal Password As String) As List(Of String)
         Registry.SetValue(ServerKey, "dbCreated", "")
         ' frmFinalSetup leaves its connections open; the pool takes them back once they are collected
         GC.Collect()
@@ -27,14 +28,14 @@ Public Module Support
         setup.txtDBPath.Text = Path.GetTempPath()
         Using messages As New Dialogs(DialogResult.OK)
             Handler(setup, "OK_Click")
-            Assert.Empty(messages.Seen)
+            Return messages.Seen
         End Using
-    End Sub
+    End Function
 
     ''' <summary>An empty Welvelia database, made through frmFinalSetup the first time.</summary>
     Public Sub EmptyDatabase()
         If Not Created Then
-            SetupDatabase(Env("TEST_SQL_SERVER"), Env("TEST_SQL_PASSWORD"))
+            Assert.Empty(SetupDatabase(Env("TEST_SQL_SERVER"), Env("TEST_SQL_PASSWORD")))
             Created = True
         End If
         For Each table In {"tblRegisteredApps", "tblLicenses", "tblAudit", "tblRegisteredUsage", "tblUnregisteredUsage", "tblSysCostCentre", "tblSysUserCostCentreLink", "tblTempOverReport", "tblTempDetailedReport", "tblDenial", "tblSysWorkstation"}
