@@ -154,4 +154,29 @@ Public Class AppDialogTests
         Assert.Equal(0, push.lstNotInstalled.Items.Count + push.lstInstalled.Items.Count)
         push.Close()
     End Sub
+
+    <Fact>
+    Public Sub EditingASuiteListsItsMembersAndTheInventoryDetails()
+        EmptyDatabase()
+        Dim office = RegisterApp("Office", "office.exe")
+        Sql("update tblRegisteredApps set ParentAppNo=@p0 where AppNo=@p1", office, RegisterApp("Word", "winword.exe"))
+        Sql("insert into tblAudit (AppName, Lang, Ver, UninstallString, InstallLocation) values ('Office 2010', 'EN', '14', 'remove.exe', 'C:\Office')")
+        Dim app = AppDialog(office)
+        Assert.False(app.cmbSuite.Enabled)
+        Assert.True(app.btnShowSuite.Visible)
+        Assert.Contains("Office 2010", app.cmbInv.Items.Cast(Of String))
+        app.cmbInv.Text = "Office 2010"
+        Using answers As New Dialogs(Sub(f)
+                                         If TypeOf f Is frmSuiteMembers Then
+                                             Assert.Equal({"Word"}, CType(f, frmSuiteMembers).lstSuiteMembers.Items.Cast(Of String))
+                                         End If
+                                         f.Close()
+                                     End Sub)
+            Handler(app, "btnShowSuite_Click")
+            Handler(app, "btnDetails_Click")
+            Assert.Equal(2, answers.Seen.Count)
+            Assert.StartsWith("Application Name = Office 2010" & vbCr & "Language = EN" & vbCr & "Version = 14" & vbCr & "Uninstall String = remove.exe", answers.Seen(1))
+        End Using
+        app.Close()
+    End Sub
 End Class
