@@ -9,7 +9,6 @@ Public Class frmrptselectoverusage
     Dim ConnectionString As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server\", "DataSource", "")
 
     Private Sub frmrptselectoverusage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ConnectionString = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server\", "DataSource", "")
         Dim Detailed As Boolean = (Me.Tag = "Detailed")
         rdoUser.Visible = Detailed
         rdoWkstn.Visible = Detailed
