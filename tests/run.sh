@@ -18,7 +18,7 @@ python3 stubs/installer.py "$WORK/install"
 export TEST_SQL_SERVER="127.0.0.1,$PORT" TEST_SQL_SERVER2="127.0.0.1,$PORT2" TEST_SQL_PASSWORD=Welvelia1
 sleep 1
 RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net452/xunit.console.exe)
-xvfb-run -a mono "$RUNNER" tests/MeterTests/bin/Debug/net48/MeterTests.dll -parallel none -noshadow -noappdomain -xml "$WORK/results.xml" "$@"
+timeout 1500 xvfb-run -a mono "$RUNNER" tests/MeterTests/bin/Debug/net48/MeterTests.dll -parallel none -noshadow -noappdomain -xml "$WORK/results.xml" "$@"
 python3 - "$WORK/results.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
 try:

@@ -213,4 +213,21 @@ Public Class MainWindowTests
         Handler(activate, "OK_Button_Click")
         Assert.Equal("ABCD-1234", Registry.GetValue(ServerKey, "Key", ""))
     End Sub
+
+    <Fact>
+    Public Sub HomePicturesAndTheirLabelsOpenTheirTabs()
+        EmptyDatabase()
+        Using main = MainWindow()
+            Dim links As New Dictionary(Of Control, TabPage) From {
+                {main.PictureBox1, main.tbReg}, {main.Label2, main.tbReg}, {main.Label4, main.tbReg},
+                {main.PictureBox2, main.tbUnreg}, {main.Label5, main.tbUnreg}, {main.Label6, main.tbUnreg},
+                {main.PictureBox3, main.tbReports}, {main.Label7, main.tbReports}, {main.Label8, main.tbReports},
+                {main.PictureBox4, main.tbSettings}, {main.Label9, main.tbSettings}, {main.Label10, main.tbSettings}}
+            For Each link In links
+                main.TabControl1.SelectedTab = main.tbHome
+                Handler(link.Key, "OnClick", EventArgs.Empty)
+                Assert.Same(link.Value, main.TabControl1.SelectedTab)
+            Next
+        End Using
+    End Sub
 End Class

@@ -104,6 +104,16 @@ Public Class ServiceTests
         Assert.Equal({"new"}, Rows("select AppName from tblAudit"))
         Assert.Equal({"new", "open"}, Rows("select UserName from tblRegisteredUsage order by UserName"))
         Assert.Equal({"new"}, Rows("select UserName from tblUnregisteredUsage"))
+        ' the console's check box turns the usage plan off, and the service then keeps old runs
+        Sql("insert into tblRegisteredUsage (UserName, startTime, EndTime) values ('old', @p0, @p0)", old(3))
+        Using main As New MeterUI.frmSoftwareMetering, messages As New Dialogs(DialogResult.OK)
+            main.Show()
+            main.chkMeterMaint.Checked = False
+            Assert.False(main.btnMeterMaint.Enabled)
+            Handler(worker, "MaintAgent")
+            main.chkMeterMaint.Checked = True
+        End Using
+        Assert.Equal({"new", "old", "open"}, Rows("select UserName from tblRegisteredUsage order by UserName"))
         Registry.SetValue(ServerKey, "AuditDelete", "24")
         Registry.SetValue(ServerKey, "MeterDelete", "24")
     End Sub
