@@ -79,13 +79,11 @@ class BigInt(int):
     pass
 
 
-def conv_int(cls):
-    def conv(b):
-        try:
-            return cls(b)
-        except ValueError:
-            return b.decode('utf-8', 'replace')
-    return conv
+def conv_bigint(b):
+    try:
+        return BigInt(b)
+    except ValueError:
+        return b.decode('utf-8', 'replace')
 
 
 def conv_datetime(b):
@@ -103,7 +101,7 @@ def conv_bit(b):
         return b.decode('utf-8', 'replace')
 
 
-sqlite3.register_converter('BIGINT', conv_int(BigInt))
+sqlite3.register_converter('BIGINT', conv_bigint)
 sqlite3.register_converter('DATETIME', conv_datetime)
 sqlite3.register_converter('BIT', conv_bit)
 sqlite3.register_adapter(datetime.datetime, fmt_datetime)
@@ -162,7 +160,7 @@ def create_table(sql):
             c = re.sub(r'^(\S+\s+\S+)', r'\1 COLLATE NOCASE', c)
         fn = {'datetime': 'sql_datetime', 'bit': 'sql_bit'}.get(re.sub(r'\(.*', '', ctype))
         if fn:
-            for ev, cond in (('INSERT', ''), ('UPDATE OF %s' % col, '')):
+            for ev in ('INSERT', 'UPDATE OF %s' % col):
                 triggers.append(
                     'CREATE TRIGGER "conv_%s_%s_%s" AFTER %s ON %s WHEN typeof(NEW.%s)=\'text\' BEGIN '
                     'UPDATE %s SET %s=%s(NEW.%s) WHERE rowid=NEW.rowid; END'
@@ -634,8 +632,7 @@ class Handler(socketserver.BaseRequestHandler):
     def batch(self, data):
         skip = struct.unpack('<I', data[:4])[0] if len(data) >= 4 else 0
         sql = data[skip:].decode('utf-16-le')
-        out, ok = self.run(sql, (), False)
-        return out
+        return self.run(sql, (), False)[0]
 
     def rpc(self, data):
         skip = struct.unpack('<I', data[:4])[0]
