@@ -16,7 +16,9 @@ SQL2=$!
 trap 'kill $SQL $SQL2 2>/dev/null; rm -rf "$WORK"' EXIT
 python3 stubs/installer.py "$WORK/install"
 export TEST_SQL_SERVER="127.0.0.1,$PORT" TEST_SQL_SERVER2="127.0.0.1,$PORT2" TEST_SQL_PASSWORD=Welvelia1
-sleep 1
+for LOG in "$WORK/sql.log" "$WORK/sql2.log"; do
+    for i in $(seq 100); do grep -q 'listening on' "$LOG" && break; sleep 0.2; done
+done
 RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net452/xunit.console.exe)
 timeout 1500 xvfb-run -a mono "$RUNNER" tests/MeterTests/bin/Debug/net48/MeterTests.dll -parallel none -noshadow -noappdomain -xml "$WORK/results.xml" "$@"
 python3 - "$WORK/results.xml" <<'PY'

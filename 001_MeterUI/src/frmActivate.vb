@@ -1,5 +1,5 @@
 ''' <summary>
-''' Stores a new activation key in the Server key's value "Key". The key is kept as given; it is
+''' Stores a new activation key in the Server key's value "Key". The key is stored trimmed and is
 ''' checked where the licence is read.
 ''' </summary>
 Public Class frmActivate

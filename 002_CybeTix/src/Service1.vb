@@ -318,11 +318,11 @@ Public Class Service1
             Exit Sub
         End Try
         Try
-            ' Finished usage only (EndTime set) that has not been sent before (ReplFlag NULL).
-            SendIntersite(ParentCon, "Select RecordNo, ProcName, Lang, Ver, starttime, endTime, Manufacturer, AppName, UserName, PID, FileName, ProductName, WorkstationName, OriginalExeName from tblUnRegisteredUsage where EndTime is not null and ReplFlag is null", "tblUnRegisteredUsage", "RecordNo")
+            ' Finished usage only (EndTime set) of a finished import (ImportingFlag=0) that has not been sent before (ReplFlag NULL).
+            SendIntersite(ParentCon, "Select RecordNo, ProcName, Lang, Ver, starttime, endTime, Manufacturer, AppName, UserName, PID, FileName, ProductName, WorkstationName, OriginalExeName from tblUnRegisteredUsage where EndTime is not null and ImportingFlag=0 and ReplFlag is null", "tblUnRegisteredUsage", "RecordNo")
             ' A registered run goes to the parent's app with the same Exe, Lang and Ver; a run
             ' whose app the parent lacks stays unsent and is tried again next time.
-            SendIntersite(ParentCon, "Select u.Recordno, a.Exe, a.Lang, a.Ver, u.startTime, u.EndTime, u.PID, u.FileName, u.WorkstationName, u.UserName from tblRegisteredUsage u, tblRegisteredApps a where u.AppNo = a.AppNo and u.EndTime is not null and u.ReplFlag is null", "tblRegisteredUsage", "Recordno")
+            SendIntersite(ParentCon, "Select u.Recordno, a.Exe, a.Lang, a.Ver, u.startTime, u.EndTime, u.PID, u.FileName, u.WorkstationName, u.UserName from tblRegisteredUsage u, tblRegisteredApps a where u.AppNo = a.AppNo and u.EndTime is not null and u.ImportingFlag=0 and u.ReplFlag is null", "tblRegisteredUsage", "Recordno")
         Catch ex As Exception
             My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - Unable to complete intersite. " & ex.Message & vbCrLf, True)
         End Try
