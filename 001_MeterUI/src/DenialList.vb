@@ -28,7 +28,7 @@ Friend Class DenialList
         UserName = ""
         Description = ""
         AppNo = ""
-        ' Any exception stops reading without notice, and rows already added stay in the list. A
+        ' Any exception stops reading with its message, and rows already added stay in the list. A
         ' NULL text column or a non-numeric Appno does this.
         Try
             readerSqlConnection.Open()
@@ -43,9 +43,10 @@ Friend Class DenialList
                 ' The Denial constructor converts this text to Int32.
                 m_Denials.Add(New Denial(DenialTime, UserName, Description, AppNo))
             End While
-            readerSqlConnection.Close()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+        Finally
+            readerSqlConnection.Close()
         End Try
         Return
     End Sub

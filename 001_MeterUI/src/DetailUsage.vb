@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Reads every row of tblTempDetailedReport once, when constructed. An error while reading ends the
-''' load quietly, keeping only the rows read before it, possibly none.
+''' load with its message, keeping only the rows read before it, possibly none.
 ''' </summary>
 Class DetailList
     ''' <summary>
@@ -30,17 +30,19 @@ Class DetailList
                 ' The name lookup opens its own connection because this one is still busy with the
                 ' open reader, so n rows cost n+1 queries.
                 AppName = GetAppName(Trim(SqlDatareader.GetValue(0)))
-                ' A NULL column cannot be trimmed to a string, so it ends the load at that row.
+                ' A NULL column cannot be trimmed to a string, so it ends the load at that row. A
+                ' run still open has no end time and is shown with a blank one.
                 StartTime = Trim(SqlDatareader.GetValue(1))
-                EndTime = Trim(SqlDatareader.GetValue(2))
+                EndTime = Trim(SqlDatareader.GetValue(2) & "")
                 UserName = Trim(SqlDatareader.GetValue(3))
                 Wkstn = Trim(SqlDatareader.GetValue(4))
                 m_Detaillist.Add(New DetailedUsage(AppName, StartTime, EndTime, UserName, Wkstn))
             End While
 
-            SqlConn.Close()
-
         Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            SqlConn.Close()
         End Try
 
 

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Reads every tblAudit row once, when constructed. An error while reading ends the load quietly,
-''' keeping only the rows read before it.
+''' Reads every tblAudit row once, when constructed. An error while reading ends the load with its
+''' message, keeping only the rows read before it.
 ''' </summary>
 Class InstalledList
     ''' <summary>
@@ -46,9 +46,10 @@ Class InstalledList
                 m_Installed.Add(New Installed(AppName, Lang, Ver, StartTime, Wkstn, UserName, InstallDate))
             End While
 
-            SqlConn.Close()
-
         Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            SqlConn.Close()
         End Try
 
 

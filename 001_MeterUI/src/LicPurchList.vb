@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Reads every tblLicenses row once, when constructed. A new instance is needed to see rows saved
-''' later by frmNewLic.
+''' later by frmNewLic. A failed read is shown to the user.
 ''' </summary>
 Friend Class LicPurchList
 
@@ -33,7 +33,7 @@ Friend Class LicPurchList
         RegAppNo = ""
         Comments = ""
 
-        ' Any exception ends reading without notice and keeps the rows already added. A NULL in
+        ' Any exception ends reading with its message and keeps the rows already added. A NULL in
         ' RegisteredAppNo or a text column, or a non-numeric NoOfLicenses, does this.
         Try
             readerSqlConnection.Open()
@@ -52,9 +52,10 @@ Friend Class LicPurchList
                 Comments = Trim(myData.GetValue(5))
                 m_LicPurch.Add(New LicPurch(LicenseName, Supplier, NoOfLicenses, PurchDate, RegAppNo, Comments))
             End While
-            readerSqlConnection.Close()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+        Finally
+            readerSqlConnection.Close()
         End Try
         Return
     End Sub
@@ -79,9 +80,10 @@ Friend Class LicPurchList
             While (myData.Read())
                 Description = Trim(myData.GetValue(0))
             End While
-            readerSqlConnection.Close()
         Catch ex As Exception
             Description = ""
+        Finally
+            readerSqlConnection.Close()
         End Try
 
         Return Description

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Reads every tblTempOverReport row once, when constructed. An error while reading ends the load
-''' quietly, keeping only the rows read before it.
+''' with its message, keeping only the rows read before it.
 ''' </summary>
 Class OverList
     Private Datasource As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server\", "DataSource", "")
@@ -34,8 +34,10 @@ Class OverList
                 m_Overlist.Add(New Usage(AppName, AppCnt, MeterCnt, AuditCnt))
             End While
 
-            SqlConn.Close()
         Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            SqlConn.Close()
         End Try
 
 

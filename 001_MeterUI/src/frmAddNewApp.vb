@@ -71,7 +71,7 @@ Public Class frmAddNewApp
                 AppNo = ""
             End If
             Dim savestring As String
-            savestring = "update tblRegisteredApps set Description=@Description, Manufacturer=@Manufacturer, Exe=@Exe, Lang=@Lang, ver=@Ver, OriginalFileName=@OriginalFileName, InvName=@InvName, ParentAppNo=@ParentAppNo where appno=@AppNo"
+            savestring = "update tblRegisteredApps set Description=@Description, Manufacturer=@Manufacturer, Exe=@Exe, Lang=@Lang, ver=@Ver, OriginalFileName=@OriginalFileName, InvName=@InvName, ParentAppNo=@ParentAppNo, UseOriginal=@UseOriginal where appno=@AppNo"
             Dim conn As New SqlConnection(ConnectionString)
             Dim comm As New SqlCommand(savestring, conn)
             comm.Parameters.AddWithValue("@Description", Trim(txtAppName.Text))
@@ -82,6 +82,7 @@ Public Class frmAddNewApp
             comm.Parameters.AddWithValue("@OriginalFileName", Trim(txtOrig.Text))
             comm.Parameters.AddWithValue("@InvName", Trim(cmbInv.Text))
             comm.Parameters.AddWithValue("@ParentAppNo", Trim(AppNo))
+            comm.Parameters.AddWithValue("@UseOriginal", IIf(rdoOrig.Checked, "1", "0"))
             comm.Parameters.AddWithValue("@AppNo", Trim(Me.Tag))
             Dim intresult As Long
             conn.Open()
@@ -122,12 +123,13 @@ Public Class frmAddNewApp
     End Function
     Private Function GetAppNo(ByVal procname, ByVal lang, ByVal ver, ByVal orig) As Object
 
-        Dim Sql As String = "Select appno from tblRegisteredApps where exe=@Exe and Lang=@Lang and Ver=@Ver"
+        Dim Sql As String = "Select appno from tblRegisteredApps where exe=@Exe and Lang=@Lang and Ver=@Ver and OriginalFilename=@OriginalFilename"
         Dim conn As New SqlConnection(ConnectionString)
         Dim comm As New SqlCommand(Sql, conn)
         comm.Parameters.AddWithValue("@Exe", CStr(procname))
         comm.Parameters.AddWithValue("@Lang", CStr(lang))
         comm.Parameters.AddWithValue("@Ver", CStr(ver))
+        comm.Parameters.AddWithValue("@OriginalFilename", CStr(orig))
         Dim intresult As Integer
         conn.Open()
         ' When no row matches, ExecuteScalar returns Nothing, which converts to 0. When several
@@ -170,12 +172,19 @@ Public Class frmAddNewApp
             Exit Sub
         End If
 
-        ' This is set before saving. On a modal dialog the form closes once this handler returns.
+        ' This is set before saving. On a modal dialog the form closes once this handler returns,
+        ' unless the save fails: the dialog then stays open with the error shown.
         Me.DialogResult = Windows.Forms.DialogResult.OK
 
         'call save function
         Dim appno As String
-        appno = SaveRegisteredApp()
+        Try
+            appno = SaveRegisteredApp()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Me.DialogResult = Windows.Forms.DialogResult.None
+            Exit Sub
+        End Try
 
 
         If rdoProcName.Checked Then
@@ -521,6 +530,7 @@ Public Class frmAddNewApp
         Catch ex As Exception
 
         Finally
+            conn.Close()
         End Try
     End Sub
 

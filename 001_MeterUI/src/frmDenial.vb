@@ -396,83 +396,85 @@ Public Class frmDenial
             ' Bin gives no leading zeros, so a time-mode value starts with the marker bit.
             ' Dropping it leaves 24 digits, where position p is hour p - 1.
             tmp = Mid(tmp, 2)
-            ' For 16809920 the first 1 is at position 10, giving a start of 9.
+            ' For 16809920 the first 1 is at position 10, giving a start of 9. A day with no 1, saved
+            ' from a fractional start and end that enclose no whole hour, loads as 0.5 to 0.5, which
+            ' saves the same.
             Dinte = InStr(tmp, "1")
-            sun1.Value = Dinte - 1
+            sun1.Value = IIf(Dinte = 0, 0.5, Dinte - 1)
             ' Searches from the start for the first 0: position 19 gives an end of 17. With no 0
             ' the run reaches hour 23, and 25 stands for the position after the last digit. Only
             ' the first run of 1s is recovered.
-            iNte = InStr(Dinte, tmp, "0")
+            iNte = InStr(Math.Max(Dinte, 1), tmp, "0")
             If iNte = 0 Then
                 iNte = 25
             End If
-            Sun2.Value = iNte - 2
+            Sun2.Value = IIf(Dinte = 0, 0.5, iNte - 2)
 
             'MONDAY
             tmp = Bin(CType(mondayHrs, Long))
             tmp = Mid(tmp, 2)
             Dinte = InStr(tmp, "1")
-            Mon1.Value = Dinte - 1
-            iNte = InStr(Dinte, tmp, "0")
+            Mon1.Value = IIf(Dinte = 0, 0.5, Dinte - 1)
+            iNte = InStr(Math.Max(Dinte, 1), tmp, "0")
             If iNte = 0 Then
                 iNte = 25
             End If
-            Mon2.Value = iNte - 2
+            Mon2.Value = IIf(Dinte = 0, 0.5, iNte - 2)
 
             'TUESDAY
             tmp = Bin(CType(tuesdayhrs, Long))
             tmp = Mid(tmp, 2)
             Dinte = InStr(tmp, "1")
-            Tue1.Value = Dinte - 1
-            iNte = InStr(Dinte, tmp, "0")
+            Tue1.Value = IIf(Dinte = 0, 0.5, Dinte - 1)
+            iNte = InStr(Math.Max(Dinte, 1), tmp, "0")
             If iNte = 0 Then
                 iNte = 25
             End If
-            tue2.Value = iNte - 2
+            tue2.Value = IIf(Dinte = 0, 0.5, iNte - 2)
 
             'WEDNEDSDAY
             tmp = Bin(CType(wednesdayHrs, Long))
             tmp = Mid(tmp, 2)
             Dinte = InStr(tmp, "1")
-            Wed1.Value = Dinte - 1
-            iNte = InStr(Dinte, tmp, "0")
+            Wed1.Value = IIf(Dinte = 0, 0.5, Dinte - 1)
+            iNte = InStr(Math.Max(Dinte, 1), tmp, "0")
             If iNte = 0 Then
                 iNte = 25
             End If
-            Wed2.Value = iNte - 2
+            Wed2.Value = IIf(Dinte = 0, 0.5, iNte - 2)
 
             'THURSDAY
             tmp = Bin(CType(thursdayHrs, Long))
             tmp = Mid(tmp, 2)
             Dinte = InStr(tmp, "1")
-            Thu1.Value = Dinte - 1
-            iNte = InStr(Dinte, tmp, "0")
+            Thu1.Value = IIf(Dinte = 0, 0.5, Dinte - 1)
+            iNte = InStr(Math.Max(Dinte, 1), tmp, "0")
             If iNte = 0 Then
                 iNte = 25
             End If
-            Thu2.Value = iNte - 2
+            Thu2.Value = IIf(Dinte = 0, 0.5, iNte - 2)
 
             'FRIDAY
             tmp = Bin(CType(fridayHrs, Long))
             tmp = Mid(tmp, 2)
             Dinte = InStr(tmp, "1")
-            Fri1.Value = Dinte - 1
-            iNte = InStr(Dinte, tmp, "0")
+            Fri1.Value = IIf(Dinte = 0, 0.5, Dinte - 1)
+            iNte = InStr(Math.Max(Dinte, 1), tmp, "0")
             If iNte = 0 Then
                 iNte = 25
             End If
-            Fri2.Value = iNte - 2
+            Fri2.Value = IIf(Dinte = 0, 0.5, iNte - 2)
 
             'SATURDAY
             tmp = Bin(CType(saturdayHrs, Long))
             tmp = Mid(tmp, 2)
             Dinte = InStr(tmp, "1")
-            Sat1.Value = Dinte - 1
-            iNte = InStr(Dinte, tmp, "0")
+            Sat1.Value = IIf(Dinte = 0, 0.5, Dinte - 1)
+            iNte = InStr(Math.Max(Dinte, 1), tmp, "0")
             If iNte = 0 Then
                 iNte = 25
             End If
-            Sat2.Value = iNte - 2
+            Sat2.Value = IIf(Dinte = 0, 0.5, iNte - 2)
 
         Else
             txtMessage.Text = ""

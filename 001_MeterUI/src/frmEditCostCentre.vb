@@ -91,8 +91,9 @@ Public Class frmEditCostCentre
             Loop
 
         Catch ex As Exception
-
-
+            ' Saving a part of the members would drop the links of the rest, so OK is turned off.
+            MsgBox(ex.Message)
+            OK_Button.Enabled = False
         Finally
             MyConnection.Close()
         End Try
@@ -104,8 +105,8 @@ Public Class frmEditCostCentre
 
     End Sub
     ''' <summary>
-    ''' Returns the link's RecordNo, or 0 when no link exists or the query fails; callers treat
-    ''' nonzero as membership.
+    ''' Returns the link's RecordNo, or 0 when no link exists; callers treat nonzero as membership.
+    ''' A failed query goes back to the caller.
     ''' </summary>
     Private Function UserisMember(ByVal Username As String, ByVal CostCentreRecordNo As Long) As Integer
         Dim cmdText As String
@@ -124,7 +125,8 @@ Public Class frmEditCostCentre
             sqlConnection1.Close()
             lngReturn = Result
         Catch ex As Exception
-            lngReturn = 0
+            sqlConnection1.Close()
+            Throw
         End Try
         Return lngReturn
 

@@ -23,8 +23,7 @@ Public Class frmFinalSetup
                 builder.IntegratedSecurity = True
             Else
                 builder.UserID = Trim(txtDBAdminUsername.Text)
-                ' The password is trimmed too, so leading or trailing spaces in it are lost.
-                builder.Password = Trim(txtDBAdminPassword.Text)
+                builder.Password = txtDBAdminPassword.Text
             End If
             ' The trailing ";" lets CreateDB append "Initial Catalog=...;" directly. The express
             ' string above ends the same way.
@@ -152,7 +151,7 @@ Public Class frmFinalSetup
 
     ''' <summary>
     ''' Open sits outside the Try, so connection failures reach the caller as exceptions. Only
-    ''' SqlExceptions from execution are shown and swallowed.
+    ''' SqlExceptions from execution are shown and swallowed; the connection is closed either way.
     ''' </summary>
     Private Sub SQLExecQry(ByVal Sql As String, ByVal connString As String)
 
@@ -165,6 +164,8 @@ Public Class frmFinalSetup
         Catch Sqle As SqlException
             MessageBox.Show(Sqle.Message.ToString)
             Exit Sub
+        Finally
+            SqlConn1.Close()
         End Try
     End Sub
 
@@ -183,6 +184,8 @@ Public Class frmFinalSetup
             MessageBox.Show(Sqle.Message.ToString)
             CreateDBQry = False
             Exit Function
+        Finally
+            SqlConn1.Close()
         End Try
         CreateDBQry = True
     End Function

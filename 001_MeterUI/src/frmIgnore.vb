@@ -56,9 +56,12 @@ Public Class frmIgnore
         cmd.Parameters.AddWithValue("@ProcName", procname)
 
         'Run query and return number of rows effected
-        cn.Open()
-        rowcount = cmd.ExecuteNonQuery()
-        cn.Close()
+        Try
+            cn.Open()
+            rowcount = cmd.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
     End Sub
     Private Sub frmIgnore_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Refresh_Ignore()
@@ -138,9 +141,10 @@ Public Class frmIgnore
                 curExe = Trim(dr.GetValue(0))
             End While
 
-            cn.Close()
         Catch exp As Exception
             curExe = ""
+        Finally
+            cn.Close()
         End Try
 
         If curExe <> "" Then

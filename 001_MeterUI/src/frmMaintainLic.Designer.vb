@@ -114,7 +114,7 @@ Partial Class frmMaintainLic
         '
         Me.btnDelete.Anchor = System.Windows.Forms.AnchorStyles.None
         Me.btnDelete.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.btnDelete.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnDelete.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnDelete.Location = New System.Drawing.Point(328, 160)
         Me.btnDelete.Name = "btnDelete"
         Me.btnDelete.Size = New System.Drawing.Size(67, 23)
@@ -126,7 +126,7 @@ Partial Class frmMaintainLic
         '
         Me.btnEdit.Anchor = System.Windows.Forms.AnchorStyles.None
         Me.btnEdit.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.btnEdit.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnEdit.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnEdit.Location = New System.Drawing.Point(255, 160)
         Me.btnEdit.Name = "btnEdit"
         Me.btnEdit.Size = New System.Drawing.Size(67, 23)

@@ -54,6 +54,9 @@ Public Class frmMaintainLic
                     total = total + Val(da_lic.GetValue(3))
                 Loop
             Catch ex As Exception
+                ' The totals are left as they were rather than set from part of the list.
+                MsgBox(ex.Message)
+                Exit Sub
             Finally
                 .Close() 'close conn
             End Try
@@ -83,9 +86,12 @@ Public Class frmMaintainLic
         connection = New SqlConnection(ConnectionString)
         command = New SqlCommand(str, connection)
         command.Parameters.AddWithValue("@RecordNo", LicNo)
-        connection.Open()
-        records_deleted = command.ExecuteNonQuery()
-        connection.Close()
+        Try
+            connection.Open()
+            records_deleted = command.ExecuteNonQuery()
+        Finally
+            connection.Close()
+        End Try
     End Sub
     Private Sub frmMaintainLic_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         refresh_Lic()

@@ -36,9 +36,12 @@ Public Class frmNewLic
             ' application number before saving.
             myCommand.Parameters.AddWithValue("@RegisteredAppNo", Trim(frmMaintainLic.Tag))
           
-            myConnection.Open()
-            myCommand.ExecuteNonQuery()
-            myConnection.Close()
+            Try
+                myConnection.Open()
+                myCommand.ExecuteNonQuery()
+            Finally
+                myConnection.Close()
+            End Try
         Else 'update
             strSQL = "update tblLicenses set " & _
                         "Supplier=@Supplier, " & _
@@ -55,9 +58,12 @@ Public Class frmNewLic
             myCommand2.Parameters.AddWithValue("@PurchaseDate", FormatDateTime(Trim(Me.dtPurchDate.Value), DateFormat.LongDate))
             myCommand2.Parameters.AddWithValue("@RecordNo", Trim(Me.Tag))
 
-            myConnection2.Open()
-            NewRecordNo = myCommand2.ExecuteScalar()
-            myConnection2.Close()
+            Try
+                myConnection2.Open()
+                NewRecordNo = myCommand2.ExecuteScalar()
+            Finally
+                myConnection2.Close()
+            End Try
             ' Back to insert mode, so a reused instance does not update the same row again.
             Me.Tag = ""
         End If
@@ -67,9 +73,16 @@ Public Class frmNewLic
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        ' Set before saving so a modal ShowDialog ends with OK once this handler returns.
+        ' Set before saving so a modal ShowDialog ends with OK once this handler returns. A failed
+        ' save is shown and the dialog stays open.
         Me.DialogResult = Windows.Forms.DialogResult.OK
-        SaveLic()
+        Try
+            SaveLic()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Me.DialogResult = Windows.Forms.DialogResult.None
+            Exit Sub
+        End Try
         Me.Tag = ""
         Me.Close()
     End Sub

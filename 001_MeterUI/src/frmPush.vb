@@ -43,9 +43,10 @@ Public Class frmPush
             While myReader.Read()
                 Result = Trim(myReader.GetValue(0))
             End While
-            myConnection.Close()
         Catch ex As Exception
             Result = ""
+        Finally
+            myConnection.Close()
         End Try
         Return Result
 
@@ -69,10 +70,10 @@ Public Class frmPush
                 Result = Trim(myReader.GetValue(0))
             End While
 
-            myConnection.Close()
-
         Catch ex As Exception
             Result = Nothing
+        Finally
+            myConnection.Close()
         End Try
         Return Result
     End Function
@@ -102,10 +103,12 @@ Public Class frmPush
         Try
             Dim reg As Microsoft.Win32.RegistryKey = Microsoft.Win32.RegistryKey.OpenRemoteBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, RemotePC)
             Dim aKey As Microsoft.Win32.RegistryKey = reg.CreateSubKey("Software\Welvelia\SoftMeter\Client", Microsoft.Win32.RegistryKeyPermissionCheck.Default)
+            aKey.Close()
 
             aKey = reg.OpenSubKey("Software\Welvelia\SoftMeter\Client", True)
             aKey.SetValue("ServerPath", My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server\", "UNCServerPath", ""))
             aKey.Close()
+            reg.Close()
         Catch ex As Exception
             MsgBox(RemotePC & ": Can't create the process. Remote Registry update failed :" & ex.Message)
             Return ex.Message
@@ -386,16 +389,16 @@ Public Class frmPush
         ' ".local". Names of 6 characters or fewer leave DomainEnd empty.
         If Len(Trim(txtDomain.Text)) > 6 Then DomainEnd = Mid(Trim(txtDomain.Text), Len(Trim(txtDomain.Text)) - 5, 6)
 
-        ' A second lookup with ".local" appended runs only when the first one found no computers
-        ' without the agent. Computers found with the agent do not count here.
-        If lstNotInstalled.Items.Count = 0 And DomainEnd <> ".local" Then
+        ' A second lookup with ".local" appended runs only when the first one found no computers,
+        ' with or without the agent.
+        If lstNotInstalled.Items.Count + lstInstalled.Items.Count = 0 And DomainEnd <> ".local" Then
             Dim OldDomain As String = txtDomain.Text
 
             txtDomain.Text = txtDomain.Text & ".local"
             PopulateComputerList()
 
             ' The typed name is restored only if the ".local" retry also found none.
-            If lstNotInstalled.Items.Count = 0 Then
+            If lstNotInstalled.Items.Count + lstInstalled.Items.Count = 0 Then
                 txtDomain.Text = OldDomain
             End If
 

@@ -117,6 +117,7 @@ Partial Public Class frmSoftwareMetering
             Loop
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
             ' Terminate connection
             conn.Close()
@@ -631,6 +632,7 @@ Partial Public Class frmSoftwareMetering
             Loop
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
             conn.Close()
         End Try

@@ -445,7 +445,7 @@ Partial Class frmSoftwareMetering
         Me.lstRegApps.Location = New System.Drawing.Point(6, 29)
         Me.lstRegApps.MultiSelect = False
         Me.lstRegApps.Name = "lstRegApps"
-        Me.lstRegApps.Scrollable = False
+        Me.lstRegApps.Scrollable = True
         Me.lstRegApps.Size = New System.Drawing.Size(735, 292)
         Me.lstRegApps.TabIndex = 0
         Me.lstRegApps.UseCompatibleStateImageBehavior = False

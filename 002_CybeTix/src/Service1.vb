@@ -172,13 +172,17 @@ Public Class Service1
 
         NewFileDate = File.GetLastWriteTime(ServerPath & "\ToClient\MeterIgnore.in")
         ' Any change in the write time reloads the list, including a restored older file.
-        ' ignoredate starts at Date's default value, so the first check always loads.
-        If NewFileDate <> ignoredate Then
-            If Debug Then My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", "About to load new ignore list" & vbCrLf, True)
+        ' ignoredate starts at Date's default value, so the first check always loads. A missing
+        ' file is left for importagent to load once it appears, as it does on each run.
+        Try
+            If NewFileDate <> ignoredate Then
+                If Debug Then My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", "About to load new ignore list" & vbCrLf, True)
 
-            MeterIgnoreList = System.IO.File.ReadAllLines(ServerPath & "\ToClient\MeterIgnore.in")
-            ignoredate = NewFileDate
-        End If
+                MeterIgnoreList = System.IO.File.ReadAllLines(ServerPath & "\ToClient\MeterIgnore.in")
+                ignoredate = NewFileDate
+            End If
+        Catch
+        End Try
 
         ' The deadlines are checked only after each 5-second sleep, so a run may start up to 5
         ' seconds after it falls due.
@@ -401,7 +405,14 @@ Public Class Service1
             If Debug Then My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - There is a file that has only been partially imported.  Cleanup will now be performed. " & Ex.Message & vbCrLf, True)
             Exit Sub
         End Try
-        count = sqlSel.ExecuteScalar
+        Try
+            count = sqlSel.ExecuteScalar
+        Catch Ex As Exception
+            ' A missing table also means the database is not ready yet: retried after the sleep.
+            If Debug Then My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - Unable to check count for tblAudit cleanup. " & Ex.Message & vbCrLf, True)
+            sqlCon.Close()
+            Exit Sub
+        End Try
         sqlCon.Close()
         ' Any nonzero count is True.
         If count Then
@@ -581,11 +592,11 @@ Public Class Service1
             ' backslash. The type is the five characters after the first underscore, and the
             ' workstation name starts ten characters after it. The last four characters (".out")
             ' are dropped. Example: "X_Audit12345PC7.out" gives type "Audit" and workstation
-            ' "PC7".
+            ' "PC7". A name too short to hold a workstation gives "".
             Dim ClientFileName As String = Mid(FileName, Len(ProcessedFilesPath & "\FromClient") + 2)
             Dim strType As String = Mid(ClientFileName, InStr(ClientFileName, "_") + 1, 5)
             Dim WorkstationName As String = Mid(ClientFileName, InStr(ClientFileName, "_") + 11)
-            WorkstationName = Mid(WorkstationName, 1, Len(WorkstationName) - 4)
+            WorkstationName = Mid(WorkstationName, 1, Math.Max(Len(WorkstationName) - 4, 0))
 
             ' Any exception while reading or importing this file jumps to the Catch at the end.
             ' The file is then not moved and is read again in full on the next import run. Rows
@@ -786,11 +797,14 @@ Public Class Service1
                                 Dim strSql As String = "Update tblRegisteredUsage set endtime='" & convertedDate & "' where (WorkstationName='" & Replace(Trim(WorkstationName), "'", "''") & "') and (endtime IS NULL)"
                                 Dim sqlCon As New SqlClient.SqlConnection(connectionstring)
                                 Dim sqlSel As New SqlClient.SqlCommand(strSql, sqlCon)
-                                ' This open is outside a Try, so a failure goes to the per-file
+                                ' This has no Catch of its own, so a failure goes to the per-file
                                 ' Catch and leaves the file in FromClient for the next run.
-                                sqlCon.Open()
-                                Dim rowsaffected As Object = sqlSel.ExecuteScalar()
-                                sqlCon.Close()
+                                Try
+                                    sqlCon.Open()
+                                    Dim rowsaffected As Object = sqlSel.ExecuteScalar()
+                                Finally
+                                    sqlCon.Close()
+                                End Try
 
                                 ' check for any orphan open ended reg apps and shut them.
                                 strSql = "Update tblUnRegisteredUsage set endtime='" & convertedDate & "' where (WorkstationName='" & Replace(Trim(WorkstationName), "'", "''") & "') and (endtime IS NULL)"
@@ -1203,9 +1217,9 @@ Public Class Service1
     Private Sub DeleteOldFiles()
         If Debug Then My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", "About to delete old files" & vbCrLf, True)
         Dim count As Long = 0
-        ' strFilePath is built from the application directory, not from the FilePath registry
-        ' value that importagent uses for Processed.
-        Dim strDir As String = strFilePath & "Processed"
+        ' The same Processed folder that importagent moves files to, under the FilePath registry
+        ' value.
+        Dim strDir As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server", "FilePath", "") & "\data\Processed"
         ' Today is midnight, so a file written ten days ago after midnight is kept and one written
         ' eleven days ago is deleted.
         Dim backdate As DateTime = Today.AddDays(-10)

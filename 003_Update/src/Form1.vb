@@ -17,6 +17,7 @@ Public Class Form1
                 Try
                     System.IO.File.Delete(My.Application.Info.DirectoryPath & "\" & localname)
                 Catch ex As Exception
+                    Throw
                 End Try
                 System.IO.File.Move(My.Application.Info.DirectoryPath & "\" & "New" & "_" & localname, My.Application.Info.DirectoryPath & "\" & localname)
             End If
@@ -34,7 +35,7 @@ Public Class Form1
 
         Dim p() As Process = Process.GetProcessesByName("Welvelia Enterprise Meter"), result As Object
 
-        If p.Length > 1 Then
+        If p.Length > 0 Then
             result = True
         Else
             result = False

@@ -65,18 +65,59 @@ Public Class AppDialogTests
         Assert.True(again.rdoTimes.Checked)
         Assert.Equal({10D, 15D}, {again.sun1.Value, again.Sun2.Value})
         Assert.Equal("Not on Sundays", again.txtMessage.Text)
-        again.Close()
+        ' a fractional Sunday around no whole hour denies none and opens again as such
+        again.sun1.Value = 9.25D
+        again.Sun2.Value = 9.75D
+        Handler(again, "OK_Button_Click")
+        Dim fractional As New frmDenial With {.Tag = "*calc.exe¦1¦EN"}
+        fractional.Show()
+        Assert.Equal({0.5D, 0.5D}, {fractional.sun1.Value, fractional.Sun2.Value})
+        fractional.Close()
+        Forms.frmAddNewApp.lblHours.Text = ""
+    End Sub
+
+    <Fact>
+    Public Sub AnOriginalNameAppGetsItsOwnUsageAndAnEditKeepsTheChosenRecognition()
+        EmptyDatabase()
+        Sql("insert into tblRegisteredApps (Description, Exe, Lang, Ver, OriginalFilename, Manufacturer, InvName, ParentAppNo, UseOriginal) values ('Old', '', 'EN', '1', 'old.exe', 'Maker', '', '', 1)")
+        Sql("insert into tblUnregisteredUsage (ProcName, OriginalExeName, Lang, Ver, UserName) values ('copy.exe', 'new.exe', 'EN', '1', 'ann')")
+        Dim app = AppDialog("")
+        app.txtAppName.Text = "New"
+        app.rdoOrig.Checked = True
+        app.txtOrig.Text = "new.exe"
+        app.txtLang.Text = "EN"
+        app.txtVer.Text = "1"
+        Handler(app, "OK_Button_Click")
+        Assert.Equal(CInt(Sql("select AppNo from tblRegisteredApps where Description='New'")), CInt(Sql("select AppNo from tblRegisteredUsage where UserName='ann'")))
+        Dim old = CStr(Sql("select AppNo from tblRegisteredApps where Description='Old'"))
+        app = AppDialog(old)
+        Assert.True(app.rdoOrig.Checked)
+        app.rdoProcName.Checked = True
+        app.txtProcName.Text = "old.exe"
+        Handler(app, "OK_Button_Click")
+        Assert.Equal(0, CInt(Sql("select UseOriginal from tblRegisteredApps where AppNo=@p0", old)))
     End Sub
 
     <Fact>
     Public Sub MaintainLicencesAddsEditsAndDeletesPurchasesAndTotalsThem()
         EmptyDatabase()
         Dim appNo = RegisterApp("Paint", "mspaint.exe")
-        Dim licences = Forms.frmMaintainLic
-        licences.Tag = appNo
-        licences.Show()
+        Dim app = AppDialog(appNo)
+        Dim seen As New List(Of String)
         Using answers As New Dialogs(Sub(f)
-                                         If TypeOf f Is frmNewLic Then
+                                         If TypeOf f Is frmMaintainLic Then
+                                             ' shown modally, as the application dialog shows it: Edit and Delete keep it open
+                                             Dim licences = CType(f, frmMaintainLic)
+                                             licences.btnAdd.PerformClick()
+                                             seen.Add(licences.lblQty.Text)
+                                             licences.lstLic.Items(0).Selected = True
+                                             licences.btnEdit.PerformClick()
+                                             seen.Add(licences.lstLic.Items(0).SubItems(1).Text & " " & licences.lstLic.Items(0).SubItems(2).Text & " " & licences.DialogResult.ToString())
+                                             licences.lstLic.Items(0).Selected = True
+                                             licences.btnDelete.PerformClick()
+                                             seen.Add(licences.lstLic.Items.Count & " " & licences.DialogResult.ToString())
+                                             licences.btnExit.PerformClick()
+                                         ElseIf TypeOf f Is frmNewLic Then
                                              Dim purchase = CType(f, frmNewLic)
                                              purchase.txtSupplier.Text = "Shop"
                                              purchase.txtQty.Text = If(purchase.Tag = "", "5", "7")
@@ -85,17 +126,33 @@ Public Class AppDialogTests
                                              f.DialogResult = DialogResult.Yes
                                          End If
                                      End Sub)
-            Handler(licences, "btnAdd_Click")
-            Assert.Equal("5", licences.lblQty.Text)
-            licences.lstLic.Items(0).Selected = True
-            Handler(licences, "btnEdit_Click")
-            Assert.Equal({"Shop", "7"}, {licences.lstLic.Items(0).SubItems(1).Text, licences.lstLic.Items(0).SubItems(2).Text})
-            Assert.Equal(7, CInt(Sql("select NoOfLicenses from tblLicenses where RegisteredAppNo=@p0", appNo)))
-            licences.lstLic.Items(0).Selected = True
-            Handler(licences, "btnDelete_Click")
+            Handler(app, "btnMaintain_Click")
+            Assert.DoesNotContain(answers.Seen, Function(m) m.StartsWith("error"))
         End Using
-        Assert.Equal(0, licences.lstLic.Items.Count)
-        licences.Close()
+        Assert.Equal({"5", "Shop 7 None", "0 None"}, seen)
+        Assert.Equal(0, CInt(Sql("select count(*) from tblLicenses")))
+        Assert.Equal("0", app.lblLic.Text)
+        app.Close()
+    End Sub
+
+    <Fact>
+    Public Sub APurchaseAndThePurchaseReportSayWhenTheDatabaseCannotBeReached()
+        Dim here As String = ConnectionString()
+        Registry.SetValue(ServerKey, "DataSource", "Data Source=127.0.0.1,1;User ID=sa;Password=x;Initial Catalog=Welvelia;")
+        Try
+            Dim purchase As New frmNewLic
+            purchase.Show()
+            purchase.txtQty.Text = "2"
+            Using answers As New Dialogs(DialogResult.OK)
+                Handler(purchase, "OK_Button_Click")
+                Assert.Empty(New LicPurchList().GetLicPurch())
+                Assert.Equal(2, answers.Seen.Count)
+            End Using
+            Assert.Equal(DialogResult.None, purchase.DialogResult)
+            purchase.Close()
+        Finally
+            Registry.SetValue(ServerKey, "DataSource", here)
+        End Try
     End Sub
 
     <Fact>

@@ -196,6 +196,24 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ACostCentreWhoseMembersCannotBeReadSaysSoAndCannotBeSaved()
+        EmptyDatabase()
+        Sql("insert into tblRegisteredUsage (UserName) values ('bob')")
+        Sql("drop table tblSysUserCostCentreLink")
+        Try
+            Using answers As New Dialogs(DialogResult.OK)
+                Dim edit As New frmEditCostCentre With {.Tag = "1"}
+                edit.Show()
+                Assert.Single(answers.Seen)
+                Assert.False(edit.OK_Button.Enabled)
+                edit.Close()
+            End Using
+        Finally
+            Sql("CREATE TABLE [dbo].[tblSysUserCostCentreLink]([RecordNo] [int] IDENTITY(1,1) NOT NULL,[UserName] [varchar](255) NOT NULL,[CostCentreRecordNo] [bigint] NOT NULL)")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MaintenanceMonthsAndActivationKeyAreStoredForTheService()
         Dim meter As New frmMeterMaint, audit As New frmAuditMaint, activate As New frmActivate
         Handler(meter, "frmMeterMaint_Load")

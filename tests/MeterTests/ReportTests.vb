@@ -45,6 +45,13 @@ Public Class ReportTests
         For Each name In {"rptComp", "rptOver", "rptSave", "rptInstalled", "rptLicPurch", "rptDenial", "rptDetailedCC"}
             Assert.Contains("MeterUI." & name & ".rdlc", reports)
         Next
+        ' a table that can be neither emptied nor filled: each step says so
+        Sql("drop table tblTempOverReport")
+        Try
+            Assert.Equal(4, Report("PictureBox5_Click").Count)
+        Finally
+            Sql("CREATE TABLE [dbo].[tblTempOverReport]([AppName] [varchar](255) NULL,[LicCount] [int] NULL,[MeterCount] [int] NULL, [AuditCount] [int] NULL)")
+        End Try
     End Sub
 
     <Fact>

@@ -51,6 +51,7 @@ Public Class ServiceTests
                    "**********")
         worker.importagent()
         ClientFile("3_Meter00001PC8.out", "START|bob|2026-03-01 09:00:00|500|winword.exe|C:\word.exe|Word|Maker|14|EN|", "BROKEN")
+        ClientFile("x.out", "odd")
         worker.importagent()
         Assert.Equal({"Paint|2026-03-02 08:00:00|0", "Word|NULL|0"}, Rows("select AppName, RemovedDate, ImportingFlag from tblAudit order by AppName").Select(Function(r) r.Replace("03/02/2026 08:00:00", "2026-03-02 08:00:00")).ToArray())
         Assert.Equal({"PC7|3.1"}, Rows("select WorkstationName, Version from tblSysWorkstation"))
@@ -58,7 +59,7 @@ Public Class ServiceTests
                      Rows("select AppNo, PID, UserName, WorkstationName, ImportingFlag, case when EndTime is null then 'open' else 'closed' end from tblRegisteredUsage order by PID"))
         Assert.Equal({"calc.exe|calc.exe"}, Rows("select ProcName, ProductName from tblUnregisteredUsage"))
         Assert.Equal({"Word|ann|400"}, Rows("select Description, UserName, PID from tblDenial"))
-        Assert.Equal({"1_Audit00001PC7.out", "2_Meter00001PC7.out"}, Directory.GetFiles(Path.Combine(DataPath, "Processed")).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f).ToArray())
+        Assert.Equal({"1_Audit00001PC7.out", "2_Meter00001PC7.out", "x.out"}, Directory.GetFiles(Path.Combine(DataPath, "Processed")).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f).ToArray())
         Assert.Equal({"3_Meter00001PC8.out"}, Directory.GetFiles(Path.Combine(DataPath, "FromClient")).Select(Function(f) Path.GetFileName(f)).ToArray())
         ' the file that failed leaves rows still flagged as importing, which CleanData removes
         Handler(worker, "CleanData")
@@ -69,6 +70,33 @@ Public Class ServiceTests
             Next
         Next
         File.WriteAllText(Path.Combine(DataPath, "ToClient", "MeterIgnore.in"), "")
+    End Sub
+
+    <Fact>
+    Public Sub WorkerWaitsForTheTablesAndStartsWithoutAnIgnoreList()
+        Dim worker = Service()
+        Dim field = Function(Name As String) GetType(Service1).GetField(Name, BindingFlags.Instance Or BindingFlags.NonPublic)
+        field("connectionstring").SetValue(worker, ConnectionString().Replace("Initial Catalog=Welvelia;", "Initial Catalog=;"))
+        Handler(worker, "CleanData")
+        Assert.False(CBool(field("SQLClean").GetValue(worker)))
+
+        Dim ignore As String = Path.Combine(DataPath, "ToClient", "MeterIgnore.in")
+        File.Delete(ignore)
+        Dim failed As Exception = Nothing
+        Dim running As New Threading.Thread(Sub()
+                                                Try
+                                                    worker.WorkProcess()
+                                                Catch ex As Threading.ThreadAbortException
+                                                Catch ex As Exception
+                                                    failed = ex
+                                                End Try
+                                            End Sub)
+        running.Start()
+        Threading.Thread.Sleep(8000)
+        running.Abort()
+        running.Join()
+        File.WriteAllText(ignore, "")
+        Assert.Null(failed)
     End Sub
 
     <Fact>

@@ -16,7 +16,7 @@ Public Module Support
     ''' <summary>The setup dialog's OK with the server option; gives the messages it showed.</summary>
     Public Function SetupDatabase(ByVal Server As String, ByVal Password As String) As List(Of String)
         Registry.SetValue(ServerKey, "dbCreated", "")
-        ' frmFinalSetup leaves its connections open; the pool takes them back once they are collected
+        ' connections that forms left open, and those in the pool, would keep setup from dropping the database
         GC.Collect()
         GC.WaitForPendingFinalizers()
         SqlConnection.ClearAllPools()
