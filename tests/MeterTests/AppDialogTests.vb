@@ -136,9 +136,11 @@ Public Class AppDialogTests
     End Sub
 
     <Fact>
-    Public Sub APurchaseAndThePurchaseReportSayWhenTheDatabaseCannotBeReached()
+    Public Sub LicencePurchasesTheirListAndTheirReportSayWhenTheDatabaseCannotBeReached()
         Dim here As String = ConnectionString()
         Registry.SetValue(ServerKey, "DataSource", "Data Source=127.0.0.1,1;User ID=sa;Password=x;Initial Catalog=Welvelia;")
+        ' forms read the connection when made: the licence list is made anew here and dropped after
+        Forms.frmMaintainLic = Nothing
         Try
             Dim purchase As New frmNewLic
             purchase.Show()
@@ -146,11 +148,16 @@ Public Class AppDialogTests
             Using answers As New Dialogs(DialogResult.OK)
                 Handler(purchase, "OK_Button_Click")
                 Assert.Empty(New LicPurchList().GetLicPurch())
-                Assert.Equal(2, answers.Seen.Count)
+                Dim licences = Forms.frmMaintainLic
+                licences.Tag = "1"
+                licences.Show()
+                Assert.Equal(3, answers.Seen.Count)
+                licences.Close()
             End Using
             Assert.Equal(DialogResult.None, purchase.DialogResult)
             purchase.Close()
         Finally
+            Forms.frmMaintainLic = Nothing
             Registry.SetValue(ServerKey, "DataSource", here)
         End Try
     End Sub
