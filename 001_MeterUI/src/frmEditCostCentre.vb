@@ -124,9 +124,8 @@ Public Class frmEditCostCentre
             Result = cmd.ExecuteScalar()
             sqlConnection1.Close()
             lngReturn = Result
-        Catch ex As Exception
+        Finally
             sqlConnection1.Close()
-            Throw
         End Try
         Return lngReturn
 
