@@ -112,7 +112,7 @@ Public Class AppDialogTests
                                              seen.Add(licences.lblQty.Text)
                                              licences.lstLic.Items(0).Selected = True
                                              licences.btnEdit.PerformClick()
-                                             seen.Add(licences.lstLic.Items(0).SubItems(1).Text & " " & licences.lstLic.Items(0).SubItems(2).Text & " " & licences.DialogResult.ToString())
+                                             seen.Add(licences.lstLic.Items(0).SubItems(1).Text & " " & licences.lstLic.Items(0).SubItems(2).Text & " " & CInt(Sql("select NoOfLicenses from tblLicenses where RegisteredAppNo=@p0", appNo)) & " " & licences.DialogResult.ToString())
                                              licences.lstLic.Items(0).Selected = True
                                              licences.btnDelete.PerformClick()
                                              seen.Add(licences.lstLic.Items.Count & " " & licences.DialogResult.ToString())
@@ -129,7 +129,7 @@ Public Class AppDialogTests
             Handler(app, "btnMaintain_Click")
             Assert.DoesNotContain(answers.Seen, Function(m) m.StartsWith("error"))
         End Using
-        Assert.Equal({"5", "Shop 7 None", "0 None"}, seen)
+        Assert.Equal({"5", "Shop 7 7 None", "0 None"}, seen)
         Assert.Equal(0, CInt(Sql("select count(*) from tblLicenses")))
         Assert.Equal("0", app.lblLic.Text)
         app.Close()
