@@ -3,13 +3,13 @@ Public Class UpdateTests
     <Fact>
     Public Sub UpdaterSwapsInTheNewConsoleAndStartsIt()
         Dim repository As String = Path.Combine(Path.GetDirectoryName(GetType(UpdateTests).Assembly.Location), "..", "..", "..", "..", "..")
-        Dim build As String = Path.Combine(repository, "001_MeterUI", "src", "bin", "Debug", "net48")
+        Dim build As String = Path.Combine(repository, "MeterUI", "src", "bin", "Debug", "net48")
         Dim folder As String = Path.Combine(Path.GetTempPath(), "update-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         For Each f In Directory.GetFiles(build, "*.dll").Concat(Directory.GetFiles(build, "*.config"))
             File.Copy(f, Path.Combine(folder, Path.GetFileName(f)))
         Next
-        Dim updater As String = Path.Combine(repository, "003_Update", "src", "bin", "Debug", "net48", "Update.exe")
+        Dim updater As String = Path.Combine(repository, "Update", "src", "bin", "Debug", "net48", "Update.exe")
         File.Copy(updater, Path.Combine(folder, "Update.exe"))
         File.Copy(updater, Path.Combine(folder, "Welvelia Enterprise Meter.exe"))
         File.Copy(Path.Combine(build, "Welvelia Enterprise Meter.exe"), Path.Combine(folder, "New_Welvelia Enterprise Meter.exe"))
