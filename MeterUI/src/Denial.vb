@@ -4,44 +4,44 @@
 Friend Class Denial
 
 
-    Private DenialTime_Renamed As String
-    Private UserName_Renamed As String
-    Private Description_Renamed As String
+    Private m_DenialTime As String
+    Private m_UserName As String
+    Private m_Description As String
 
-    Private AppNo_Renamed As Integer
+    Private m_AppNo As Integer
     Public Property DenialTime() As String
         Get
-            Return DenialTime_Renamed
+            Return m_DenialTime
         End Get
         Set(ByVal value As String)
-            DenialTime_Renamed = value
+            m_DenialTime = value
         End Set
     End Property
 
     Public Property UserName() As String
         Get
-            Return UserName_Renamed
+            Return m_UserName
         End Get
         Set(ByVal value As String)
-            UserName_Renamed = value
+            m_UserName = value
         End Set
     End Property
 
     Public Property Description() As String
         Get
-            Return Description_Renamed
+            Return m_Description
         End Get
         Set(ByVal value As String)
-            Description_Renamed = value
+            m_Description = value
         End Set
     End Property
 
     Public Property AppNo() As Int32
         Get
-            Return AppNo_Renamed
+            Return m_AppNo
         End Get
         Set(ByVal value As Int32)
-            AppNo_Renamed = value
+            m_AppNo = value
         End Set
     End Property
     ''' <summary>
@@ -52,10 +52,10 @@ Friend Class Denial
                    ByVal Description As String, ByVal AppNo As Int32)
 
 
-        DenialTime_Renamed = DenialTime
-        UserName_Renamed = Username
-        Description_Renamed = Description
-        AppNo_Renamed = AppNo
+        m_DenialTime = DenialTime
+        m_UserName = Username
+        m_Description = Description
+        m_AppNo = AppNo
     End Sub
 
 

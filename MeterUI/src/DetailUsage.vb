@@ -88,60 +88,60 @@ End Class
 
 Class DetailedUsage
 
-    Private AppName_Renamed As String
-    Private StartTime_Renamed As String
-    Private EndTime_Renamed As String
-    Private Wkstn_Renamed As String
-    Private UserName_Renamed As String
+    Private m_AppName As String
+    Private m_StartTime As String
+    Private m_EndTime As String
+    Private m_Wkstn As String
+    Private m_UserName As String
 
 
     Public Property AppName() As String
         Get
-            Return AppName_Renamed
+            Return m_AppName
         End Get
         Set(ByVal value As String)
-            AppName_Renamed = value
+            m_AppName = value
         End Set
     End Property
     Public Property StartTime() As String
         Get
-            Return StartTime_Renamed
+            Return m_StartTime
         End Get
         Set(ByVal value As String)
-            StartTime_Renamed = value
+            m_StartTime = value
         End Set
     End Property
     Public Property EndTime() As String
         Get
-            Return EndTime_Renamed
+            Return m_EndTime
         End Get
         Set(ByVal value As String)
-            EndTime_Renamed = value
+            m_EndTime = value
         End Set
     End Property
     Public Property wkstn() As String
         Get
-            Return Wkstn_Renamed
+            Return m_Wkstn
         End Get
         Set(ByVal value As String)
-            Wkstn_Renamed = value
+            m_Wkstn = value
         End Set
     End Property
     Public Property UserName() As String
         Get
-            Return UserName_Renamed
+            Return m_UserName
         End Get
         Set(ByVal value As String)
-            UserName_Renamed = value
+            m_UserName = value
         End Set
     End Property
     Public Sub New(ByVal AppName As String, ByVal StartTime As String, ByVal EndTime As String, _
     ByVal UserName As String, ByVal Wkstn As String)
-        AppName_Renamed = AppName
-        StartTime_Renamed = StartTime
-        EndTime_Renamed = EndTime
-        Wkstn_Renamed = Wkstn
-        UserName_Renamed = UserName
+        m_AppName = AppName
+        m_StartTime = StartTime
+        m_EndTime = EndTime
+        m_Wkstn = Wkstn
+        m_UserName = UserName
     End Sub
 
 End Class

@@ -67,60 +67,60 @@ End Class
 
 
 Class Installed
-    Private AppName_Renamed As String
-    Private Lang_Renamed As String
-    Private Ver_Renamed As String
-    Private StartTime_Renamed As String
-    Private Wkstn_Renamed As String
-    Private UserName_Renamed As String
-    Private InstallDate_Renamed As String
+    Private m_AppName As String
+    Private m_Lang As String
+    Private m_Ver As String
+    Private m_StartTime As String
+    Private m_Wkstn As String
+    Private m_UserName As String
+    Private m_InstallDate As String
 
     Public Property AppName() As String
         Get
-            Return AppName_Renamed
+            Return m_AppName
         End Get
         Set(ByVal value As String)
-            AppName_Renamed = value
+            m_AppName = value
         End Set
     End Property
     Public Property Lang() As String
         Get
-            Return Lang_Renamed
+            Return m_Lang
         End Get
         Set(ByVal value As String)
-            Lang_Renamed = value
+            m_Lang = value
         End Set
     End Property
     Public Property Ver() As String
         Get
-            Return Ver_Renamed
+            Return m_Ver
         End Get
         Set(ByVal value As String)
-            Ver_Renamed = value
+            m_Ver = value
         End Set
     End Property
     Public Property StartTime() As String
         Get
-            Return StartTime_Renamed
+            Return m_StartTime
         End Get
         Set(ByVal value As String)
-            StartTime_Renamed = value
+            m_StartTime = value
         End Set
     End Property
     Public Property wkstn() As String
         Get
-            Return Wkstn_Renamed
+            Return m_Wkstn
         End Get
         Set(ByVal value As String)
-            Wkstn_Renamed = value
+            m_Wkstn = value
         End Set
     End Property
     Public Property UserName() As String
         Get
-            Return UserName_Renamed
+            Return m_UserName
         End Get
         Set(ByVal value As String)
-            UserName_Renamed = value
+            m_UserName = value
         End Set
     End Property
     ''' <summary>
@@ -129,21 +129,21 @@ Class Installed
     ''' </summary>
     Public Property InstalDate() As String
         Get
-            Return InstallDate_Renamed
+            Return m_InstallDate
         End Get
         Set(ByVal value As String)
-            InstallDate_Renamed = value
+            m_InstallDate = value
         End Set
     End Property
     Public Sub New(ByVal AppName As String, ByVal Lang As String, ByVal Ver As String, _
                     ByVal StartTime As String, ByVal Wkstn As String, ByVal UserName As String, ByVal InstallDate As String)
-        AppName_Renamed = AppName
-        Lang_Renamed = Lang
-        Ver_Renamed = Ver
-        StartTime_Renamed = StartTime
-        Wkstn_Renamed = Wkstn
-        UserName_Renamed = UserName
-        InstallDate_Renamed = InstallDate
+        m_AppName = AppName
+        m_Lang = Lang
+        m_Ver = Ver
+        m_StartTime = StartTime
+        m_Wkstn = Wkstn
+        m_UserName = UserName
+        m_InstallDate = InstallDate
     End Sub
 
 End Class

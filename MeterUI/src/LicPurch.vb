@@ -3,47 +3,47 @@
 ''' </summary>
 Friend Class LicPurch
 
-    Private LicenseName_Renamed As String
-    Private Supplier_Renamed As String
-    Private NoOfLicenses_Renamed As Integer
+    Private m_LicenseName As String
+    Private m_Supplier As String
+    Private m_NoOfLicenses As Integer
     ''' <summary>
     ''' Stored as text, not a Date, so sorting or comparing works on the characters.
     ''' </summary>
-    Private PurchDate_Renamed As String
-    Private RegAppNo_Renamed As String
-    Private Comments_Renamed As String
+    Private m_PurchDate As String
+    Private m_RegAppNo As String
+    Private m_Comments As String
 
 
     Public Property LicenseName() As String
         Get
-            Return LicenseName_Renamed
+            Return m_LicenseName
         End Get
         Set(ByVal value As String)
-            LicenseName_Renamed = value
+            m_LicenseName = value
         End Set
     End Property
     Public Property Supplier() As String
         Get
-            Return Supplier_Renamed
+            Return m_Supplier
         End Get
         Set(ByVal value As String)
-            Supplier_Renamed = value
+            m_Supplier = value
         End Set
     End Property
     Public Property NoOfLicenses() As Integer
         Get
-            Return NoOfLicenses_Renamed
+            Return m_NoOfLicenses
         End Get
         Set(ByVal value As Integer)
-            NoOfLicenses_Renamed = value
+            m_NoOfLicenses = value
         End Set
     End Property
     Public Property PurchDate() As String
         Get
-            Return PurchDate_Renamed
+            Return m_PurchDate
         End Get
         Set(ByVal value As String)
-            PurchDate_Renamed = value
+            m_PurchDate = value
         End Set
     End Property
     ''' <summary>
@@ -51,18 +51,18 @@ Friend Class LicPurch
     ''' </summary>
     Public Property RegAppNo() As String
         Get
-            Return RegAppNo_Renamed
+            Return m_RegAppNo
         End Get
         Set(ByVal value As String)
-            RegAppNo_Renamed = value
+            m_RegAppNo = value
         End Set
     End Property
     Public Property Comments() As String
         Get
-            Return Comments_Renamed
+            Return m_Comments
         End Get
         Set(ByVal value As String)
-            Comments_Renamed = value
+            m_Comments = value
         End Set
     End Property
 
@@ -79,12 +79,12 @@ Friend Class LicPurch
                     ByVal comments As String)
 
 
-        LicenseName_Renamed = LicenseName
-        Supplier_Renamed = Supplier
-        NoOfLicenses_Renamed = NoOfLicenses
-        PurchDate_Renamed = PurchDate
-        RegAppNo_Renamed = RegAppNo
-        Comments_Renamed = comments
+        m_LicenseName = LicenseName
+        m_Supplier = Supplier
+        m_NoOfLicenses = NoOfLicenses
+        m_PurchDate = PurchDate
+        m_RegAppNo = RegAppNo
+        m_Comments = comments
 
     End Sub
 

@@ -80,49 +80,49 @@ End Class
 ''' One row of licence count set against metered and audited counts.
 ''' </summary>
 Class Usage
-    Private AppName_Renamed As String
-    Private LicCnt_Renamed As Integer
-    Private MeterCnt_Renamed As Integer
-    Private AuditCnt_Renamed As Integer
+    Private m_AppName As String
+    Private m_LicCnt As Integer
+    Private m_MeterCnt As Integer
+    Private m_AuditCnt As Integer
 
     Public Property AppName() As String
         Get
-            Return AppName_Renamed
+            Return m_AppName
         End Get
         Set(ByVal value As String)
-            AppName_Renamed = value
+            m_AppName = value
         End Set
     End Property
     Public Property LicCnt() As Integer
         Get
-            Return LicCnt_Renamed
+            Return m_LicCnt
         End Get
         Set(ByVal value As Integer)
-            LicCnt_Renamed = value
+            m_LicCnt = value
         End Set
     End Property
     Public Property MeterCnt() As Integer
         Get
-            Return MeterCnt_Renamed
+            Return m_MeterCnt
         End Get
         Set(ByVal value As Integer)
-            MeterCnt_Renamed = value
+            m_MeterCnt = value
         End Set
     End Property
     Public Property AuditCnt() As Integer
         Get
-            Return AuditCnt_Renamed
+            Return m_AuditCnt
         End Get
         Set(ByVal value As Integer)
-            AuditCnt_Renamed = value
+            m_AuditCnt = value
         End Set
     End Property
     Public Sub New(ByVal AppName As String, ByVal LicCnt As Integer, _
     ByVal MeterCnt As Integer, ByVal AuditCnt As Integer)
-        AppName_Renamed = AppName
-        LicCnt_Renamed = LicCnt
-        MeterCnt_Renamed = MeterCnt
-        AuditCnt_Renamed = AuditCnt
+        m_AppName = AppName
+        m_LicCnt = LicCnt
+        m_MeterCnt = MeterCnt
+        m_AuditCnt = AuditCnt
     End Sub
 
 End Class
