@@ -1,6 +1,6 @@
 Public NotInheritable Class frmAboutBox1
 
-    Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set the title of the form.
         Dim applicationTitle As String
         ' When the assembly has no Title, the caption falls back to the assembly name without its

@@ -483,7 +483,7 @@ Public Class frmAddNewApp
             GetSuiteChildren = 0
         End Try
     End Function
-    Private Sub GroupBox1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fmeApp.Enter
+    Private Sub fmeApp_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fmeApp.Enter
 
     End Sub
 
@@ -577,7 +577,7 @@ Public Class frmAddNewApp
     ''' <summary>
     ''' Only the field that the chosen mode meters by can be edited.
     ''' </summary>
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoProcName.CheckedChanged
+    Private Sub rdoProcName_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoProcName.CheckedChanged
         txtProcName.Enabled = True
         txtOrig.Enabled = False
     End Sub

@@ -187,23 +187,23 @@ Public Class frmDenial
 
     End Sub
 
-    Private Sub NumericUpDown2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sun2.ValueChanged
+    Private Sub Sun2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sun2.ValueChanged
 
     End Sub
 
-    Private Sub NumericUpDown6_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tue1.ValueChanged
+    Private Sub Tue1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tue1.ValueChanged
 
     End Sub
 
-    Private Sub NumericUpDown12_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fri1.ValueChanged
+    Private Sub Fri1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fri1.ValueChanged
 
     End Sub
 
-    Private Sub NumericUpDown13_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sat2.ValueChanged
+    Private Sub Sat2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sat2.ValueChanged
 
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMessage.TextChanged
+    Private Sub txtMessage_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMessage.TextChanged
 
     End Sub
 

@@ -242,7 +242,7 @@ Public Class frmFinalSetup
 
     End Sub
 
-    Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblexpress.Click
+    Private Sub lblexpress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblexpress.Click
 
     End Sub
 End Class

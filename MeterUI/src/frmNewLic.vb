@@ -92,7 +92,7 @@ Public Class frmNewLic
         Me.Close()
     End Sub
 
-    Private Sub fmrNewLic_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNewLic_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' In edit mode the fields keep what the caller filled in. dtPurchDate is never reset here
         ' and keeps its previous value on a reused instance.
         If Me.Tag = "" Then

@@ -75,7 +75,7 @@ Partial Public Class frmSoftwareMetering
         refresh_apps()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRefreshNew.Click
+    Private Sub btnRefreshNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRefreshNew.Click
         Refresh_New()
 
     End Sub
@@ -136,7 +136,7 @@ Partial Public Class frmSoftwareMetering
 
     End Sub
 
-    Private Sub Button14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
         Dim newValue As Long
 
@@ -189,7 +189,7 @@ Partial Public Class frmSoftwareMetering
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEdit.Click
+    Private Sub btnEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEdit.Click
         Dim intselIndex As Integer
         If lstCost.SelectedItems.Count > 0 Then
 
@@ -322,7 +322,7 @@ Partial Public Class frmSoftwareMetering
         frmAuditMaint.ShowDialog()
     End Sub
 
-    Private Sub btnDataSumm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnIntersite.Click
+    Private Sub btnIntersite_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnIntersite.Click
         frmIntersite.ShowDialog()
     End Sub
 
@@ -530,7 +530,7 @@ Partial Public Class frmSoftwareMetering
     Private Sub chkSuite_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSuite.CheckedChanged
         refresh_apps()
     End Sub
-    Private Sub Button1_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         frmPush.ShowDialog()
     End Sub
 

@@ -171,9 +171,9 @@ Public Class AppDialogTests
         ignore.Show()
         Using answers As New Dialogs(DialogResult.Yes)
             ignore.txtNew.Text = "winword.exe"
-            Handler(ignore, "Button1_Click")
+            Handler(ignore, "btnNew_Click")
             ignore.txtNew.Text = "game.exe"
-            Handler(ignore, "Button1_Click")
+            Handler(ignore, "btnNew_Click")
             Assert.Equal("This process is already registered as an application", answers.Seen(0))
         End Using
         Assert.Equal({"game.exe"}, File.ReadAllLines(Path.Combine(ToClient, "MeterIgnore.in")))

@@ -149,7 +149,7 @@ Public Class MainWindowTests
             main.chkMeter.Checked = True
             main.chkAudit.Checked = False
             main.lstAudit.SelectedIndex = 4
-            Handler(main, "Button14_Click")
+            Handler(main, "btnSave_Click")
             Dim config = File.ReadAllText(Path.Combine(Registry.GetValue(ServerKey, "FilePath", ""), "data", "ToClient", "Config.in"))
             Assert.Contains("MeterEnabled=True" & vbCrLf & "AuditEnabled=False" & vbCrLf & "AuditInterval=86400" & vbCrLf, config)
             main.chkIntersite.Checked = True
@@ -185,7 +185,7 @@ Public Class MainWindowTests
                 main.TabControl1.SelectedTab = main.tbSettings
                 Handler(main, "btnNew_Click")
                 Assert.Equal("Sales", main.lstCost.Items(0).Text)
-                Handler(main, "Button3_Click")
+                Handler(main, "btnEdit_Click")
                 Assert.Equal("bob", CStr(Sql("select UserName from tblSysUserCostCentreLink")))
                 Handler(main, "btnDel_Click")
                 Assert.Contains("Please enter a name for the Cost Centre", answers.Seen)
