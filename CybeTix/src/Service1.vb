@@ -231,13 +231,12 @@ Public Class Service1
             ' midnight 24 months ago are deleted.
             Dim Saveddate As Date = DateAndTime.Today.AddMonths(-intMonths)
             Dim convertedDate As Object = Saveddate.ToString("yyyy-MM-dd HH:mm:ss")
-            Dim strSqlins As String = "Delete from tblAudit where starttime<='" & convertedDate & "'"
+            Dim strSqlDel As String = "Delete from tblAudit where starttime<='" & convertedDate & "'"
             Dim sqlCon As New SqlClient.SqlConnection(connectionstring)
-            Dim sqlIns As New SqlClient.SqlCommand(strSqlins, sqlCon)
-            Dim intrecordsaffected As Integer
+            Dim sqlDel As New SqlClient.SqlCommand(strSqlDel, sqlCon)
             Try
                 sqlCon.Open()
-                intrecordsaffected = sqlIns.ExecuteNonQuery()
+                sqlDel.ExecuteNonQuery()
             Catch ex As Exception
                 If Debug Then My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", "Unable to perform maintenance on tblAudit" & ex.Message & vbCrLf, True)
             End Try
@@ -273,13 +272,12 @@ Public Class Service1
             Dim convertedDate As Object = Saveddate.ToString("yyyy-MM-dd HH:mm:ss")
             ' Rows with a NULL Endtime are still running and never match <=, so open usage is
             ' never purged here.
-            Dim strSqlins As String = "Delete from tblRegisteredUsage where Endtime<='" & convertedDate & "'"
+            Dim strSqlDel As String = "Delete from tblRegisteredUsage where Endtime<='" & convertedDate & "'"
             Dim sqlcon1 As New SqlClient.SqlConnection(connectionstring)
-            Dim sqlins1 As New SqlClient.SqlCommand(strSqlins, sqlcon1)
-            Dim intrecordsaffected As Integer
+            Dim sqlDel1 As New SqlClient.SqlCommand(strSqlDel, sqlcon1)
             Try
                 sqlcon1.Open()
-                intrecordsaffected = sqlins1.ExecuteNonQuery()
+                sqlDel1.ExecuteNonQuery()
             Catch ex As Exception
                 If Debug Then My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", "Unable to perform maintenance on tblRegisteredUsage" & ex.Message & vbCrLf, True)
             End Try
@@ -289,12 +287,12 @@ Public Class Service1
             ' Unregistered usage is kept for two months regardless of MeterDelete.
             Saveddate = DateAndTime.Today.AddMonths(-2) ' this maintains the UnRegisteredUsage to a fixed 2 month, not user configurible.
             convertedDate = Saveddate.ToString("yyyy-MM-dd HH:mm:ss")
-            strSqlins = "Delete from tblUnRegisteredUsage where Endtime<='" & convertedDate & "'"
+            strSqlDel = "Delete from tblUnRegisteredUsage where Endtime<='" & convertedDate & "'"
             Dim sqlcon2 As New SqlClient.SqlConnection(connectionstring)
-            Dim sqlins2 As New SqlClient.SqlCommand(strSqlins, sqlcon2)
+            Dim sqlDel2 As New SqlClient.SqlCommand(strSqlDel, sqlcon2)
             Try
                 sqlcon2.Open()
-                intrecordsaffected = sqlins2.ExecuteNonQuery()
+                sqlDel2.ExecuteNonQuery()
             Catch ex As Exception
                 If Debug Then My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", "Unable to perform maintenance on tblUnregisteredUsage" & ex.Message & vbCrLf, True)
             End Try
@@ -423,7 +421,7 @@ Public Class Service1
             Dim SqlDel As New SqlClient.SqlCommand(strSqlDel, sqlCon)
             Try
                 sqlCon.Open()
-                Dim UpdateRows As Long = SqlDel.ExecuteScalar
+                SqlDel.ExecuteScalar()
             Catch Ex As Exception
                 If Debug Then My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - Unable to perform tblAudit cleanup. " & Ex.Message & vbCrLf, True)
             End Try
@@ -447,7 +445,7 @@ Public Class Service1
             Dim SqlDel1 As New SqlClient.SqlCommand(strSqlDel1, sqlCon)
             Try
                 sqlCon.Open()
-                Dim UpdateRows As Long = SqlDel1.ExecuteScalar
+                SqlDel1.ExecuteScalar()
             Catch Ex As Exception
                 If Debug Then My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - Unable to perform tblRegisteredUsage cleanup. " & Ex.Message & vbCrLf, True)
             End Try
@@ -471,10 +469,9 @@ Public Class Service1
             If DetailedDebug Then My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - There is a file that has only been partially imported.  Cleanup will now be performed" & vbCrLf, True)
             Dim strSqlDel2 As String = "Delete from  tblUnRegisteredUsage where ImportingFlag=1"
             Dim SqlDel2 As New SqlClient.SqlCommand(strSqlDel2, sqlCon)
-            Dim UpdateRows2 As Long
             Try
                 sqlCon.Open()
-                UpdateRows2 = SqlDel2.ExecuteScalar
+                SqlDel2.ExecuteScalar()
             Catch Ex As Exception
                 If Debug Then My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - Unable to perform tblUnRegisteredUsage cleanup. " & Ex.Message & vbCrLf, True)
             End Try
@@ -603,14 +600,13 @@ Public Class Service1
             ' already inserted keep ImportingFlag=1 until a marker line clears them or CleanData
             ' removes them.
             Try
-                Dim linesArr As Object = System.IO.File.ReadAllLines(FileName)
+                Dim linesArr As String() = System.IO.File.ReadAllLines(FileName)
                 For Each textline As String In linesArr
                     ' Fields are tab-separated and read by position. A line with fewer fields than
                     ' a branch reads throws IndexOutOfRangeException, which abandons the rest of
                     ' the file.
                     Dim tabsAsSeparators As Char() = New Char() {vbTab}
-                    Dim temp As String = textline
-                    Dim myArray As String() = temp.Split(tabsAsSeparators)
+                    Dim myArray As String() = textline.Split(tabsAsSeparators)
                     ' A type other than "Audit" or "Meter" matches no case, so its lines are
                     ' ignored but the file is still moved to Processed.
                     Select Case strType
@@ -729,14 +725,14 @@ Public Class Service1
 
                                     Dim dtmJobdate As Date = myArray(2)
                                     Dim convertedDate As Object = dtmJobdate.ToString("yyyy-MM-dd HH:mm:ss")
-                                    Dim strSqldel As Object = "Insert into tblSysWorkstation (WorkstationName, ClientInstallDate, Version) Values ('" _
+                                    Dim strSqlIns As String = "Insert into tblSysWorkstation (WorkstationName, ClientInstallDate, Version) Values ('" _
                                             & Replace(Trim(WorkstationName), "'", "''") & "','" _
                                             & convertedDate & "','" & Replace(Trim(myArray(1)), "'", "''") & "')"
                                     Dim sqlCon As New SqlClient.SqlConnection(connectionstring)
-                                    Dim sqlDel As New SqlClient.SqlCommand(strSqldel, sqlCon)
+                                    Dim sqlIns As New SqlClient.SqlCommand(strSqlIns, sqlCon)
                                     Try
                                         sqlCon.Open()
-                                        sqlDel.ExecuteNonQuery()
+                                        sqlIns.ExecuteNonQuery()
                                     Catch ex As Exception
                                         My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - Unable to Add new workstation.  " & ex.Message & vbCrLf, True)
 
@@ -796,12 +792,12 @@ Public Class Service1
                                 ' check for any orphan open ended reg apps and shut them.
                                 Dim strSql As String = "Update tblRegisteredUsage set endtime='" & convertedDate & "' where (WorkstationName='" & Replace(Trim(WorkstationName), "'", "''") & "') and (endtime IS NULL)"
                                 Dim sqlCon As New SqlClient.SqlConnection(connectionstring)
-                                Dim sqlSel As New SqlClient.SqlCommand(strSql, sqlCon)
+                                Dim sqlUpd As New SqlClient.SqlCommand(strSql, sqlCon)
                                 ' This has no Catch of its own, so a failure goes to the per-file
                                 ' Catch and leaves the file in FromClient for the next run.
                                 Try
                                     sqlCon.Open()
-                                    Dim rowsaffected As Object = sqlSel.ExecuteScalar()
+                                    sqlUpd.ExecuteScalar()
                                 Finally
                                     sqlCon.Close()
                                 End Try
@@ -809,10 +805,10 @@ Public Class Service1
                                 ' check for any orphan open ended reg apps and shut them.
                                 strSql = "Update tblUnRegisteredUsage set endtime='" & convertedDate & "' where (WorkstationName='" & Replace(Trim(WorkstationName), "'", "''") & "') and (endtime IS NULL)"
 
-                                Dim sqlSel2 As New SqlClient.SqlCommand(strSql, sqlCon)
+                                Dim sqlUpd2 As New SqlClient.SqlCommand(strSql, sqlCon)
                                 Try
                                     sqlCon.Open()
-                                    Dim rowsaffected2 As Object = sqlSel2.ExecuteScalar()
+                                    sqlUpd2.ExecuteScalar()
                                 Catch Ex As Exception
                                     My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - Unable to set endtime on tblunregisteredusage.  " & strSql & "." & Ex.Message & vbCrLf, True)
                                 End Try
@@ -836,13 +832,13 @@ Public Class Service1
                                 ' workstation is inserted.
                                 If ClientInstallDate = "" Then
                                     My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - About to write time out. time = " & convertedDate & vbCrLf, True)
-                                    Dim strSqldel As Object = "Insert into tblSysWorkstation (WorkstationName, ClientInstallDate) Values ('" _
+                                    Dim strSqlIns As String = "Insert into tblSysWorkstation (WorkstationName, ClientInstallDate) Values ('" _
                                      & Replace(Trim(WorkstationName), "'", "''") & "','" _
                                      & convertedDate & "')"
-                                    Dim sqlDel As New SqlClient.SqlCommand(strSqldel, sqlCon)
+                                    Dim sqlIns As New SqlClient.SqlCommand(strSqlIns, sqlCon)
                                     Try
                                         sqlCon.Open()
-                                        sqlDel.ExecuteScalar()
+                                        sqlIns.ExecuteScalar()
                                     Catch ex As Exception
                                         My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - Unable to set ClientInstallDate on tblsysWorkstation.  " & ex.Message & vbCrLf, True)
 
@@ -856,26 +852,25 @@ Public Class Service1
                             If myArray(0) = "STOP" Then
                                 Dim convertedDate As Object = CType(myArray(2), Date).ToString("yyyy-MM-dd HH:mm:ss")
                                 Dim strSqlUpd As String = "Update tblRegisteredUsage set endtime='" & convertedDate & "' where WorkstationName='" & Replace(WorkstationName, "'", "''") & "' and PID='" & Replace(Trim(myArray(3)), "'", "''") & "'"
-                                Dim sqlUpd As New SqlClient.SqlConnection(connectionstring)
-                                Dim sqlComm As New SqlClient.SqlCommand(strSqlUpd, sqlUpd)
-                                Dim UpdateRows As Object
+                                Dim sqlCon As New SqlClient.SqlConnection(connectionstring)
+                                Dim sqlComm As New SqlClient.SqlCommand(strSqlUpd, sqlCon)
                                 Try
-                                    sqlUpd.Open()
-                                    UpdateRows = sqlComm.ExecuteScalar
+                                    sqlCon.Open()
+                                    sqlComm.ExecuteScalar()
                                 Catch Ex As Exception
                                     My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - Unable to set endtime on tblregisteredusage.  " & Ex.Message & vbCrLf, True)
                                 End Try
-                                sqlUpd.Close()
+                                sqlCon.Close()
 
                                 strSqlUpd = "Update tblUnRegisteredUsage set endtime='" & convertedDate & "' where WorkstationName='" & Replace(WorkstationName, "'", "''") & "' and PID='" & Replace(myArray(3), "'", "''") & "'"
-                                Dim sqlComm1 As New SqlClient.SqlCommand(strSqlUpd, sqlUpd)
+                                Dim sqlComm1 As New SqlClient.SqlCommand(strSqlUpd, sqlCon)
                                 Try
-                                    sqlUpd.Open()
-                                    UpdateRows = sqlComm1.ExecuteScalar
+                                    sqlCon.Open()
+                                    sqlComm1.ExecuteScalar()
                                 Catch Ex As Exception
                                     My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - Unable to set endtime 1 on tblunregisteredusage.  " & Ex.Message & vbCrLf, True)
                                 End Try
-                                sqlUpd.Close()
+                                sqlCon.Close()
                                 If DetailedDebug Then My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - set endtime on tblunregisteredusage. sql= " & strSqlUpd & vbCrLf, True)
                             End If
 
@@ -1079,29 +1074,28 @@ Public Class Service1
                             'Updating the importing flag if the Meter is not importing as 0
                             If Mid(myArray(0), 1, 10) = "**********" Then
 
-                                Dim strSqlIns = "update tblRegisteredUsage set ImportingFlag='0' where importingflag='1'"
-                                Dim CnString As New SqlClient.SqlConnection(connectionstring)
-                                Dim sqlIns = New SqlClient.SqlCommand(strSqlIns, CnString)
+                                Dim strSqlUpd = "update tblRegisteredUsage set ImportingFlag='0' where importingflag='1'"
+                                Dim sqlCon As New SqlClient.SqlConnection(connectionstring)
+                                Dim sqlUpd = New SqlClient.SqlCommand(strSqlUpd, sqlCon)
 
-                                Dim Updaterows As Long
                                 Try
-                                    CnString.Open()
-                                    Updaterows = sqlIns.ExecuteScalar
+                                    sqlCon.Open()
+                                    sqlUpd.ExecuteScalar()
                                 Catch Ex As Exception
                                     My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - Unable to set importing falg on tblregisteredusage.  " & Ex.Message & vbCrLf, True)
                                 End Try
-                                CnString.Close()
+                                sqlCon.Close()
 
-                                strSqlIns = "update tblUnRegisteredUsage set ImportingFlag='0' where importingflag='1'"
-                                Dim CnString1 As New SqlClient.SqlConnection(connectionstring)
-                                Dim sqlIns1 = New SqlClient.SqlCommand(strSqlIns, CnString1)
+                                strSqlUpd = "update tblUnRegisteredUsage set ImportingFlag='0' where importingflag='1'"
+                                Dim sqlCon1 As New SqlClient.SqlConnection(connectionstring)
+                                Dim sqlUpd1 = New SqlClient.SqlCommand(strSqlUpd, sqlCon1)
                                 Try
-                                    CnString1.Open()
-                                    Updaterows = sqlIns1.ExecuteScalar
+                                    sqlCon1.Open()
+                                    sqlUpd1.ExecuteScalar()
                                 Catch Ex As Exception
                                     My.Computer.FileSystem.WriteAllText(strDebugPath & "\ServiceDebug.txt", Date.Now & " : ServerService - Unable to set importing flag on tblunregisteredusage.  " & Ex.Message & vbCrLf, True)
                                 End Try
-                                CnString1.Close()
+                                sqlCon1.Close()
                             End If
 
                             System.Console.WriteLine(myArray(0))
