@@ -14,11 +14,7 @@ Public Class Form1
 
         Try
             If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\" & "New" & "_" & localname) Then
-                Try
-                    System.IO.File.Delete(My.Application.Info.DirectoryPath & "\" & localname)
-                Catch ex As Exception
-                    Throw
-                End Try
+                System.IO.File.Delete(My.Application.Info.DirectoryPath & "\" & localname)
                 System.IO.File.Move(My.Application.Info.DirectoryPath & "\" & "New" & "_" & localname, My.Application.Info.DirectoryPath & "\" & localname)
             End If
 
@@ -33,13 +29,8 @@ Public Class Form1
 
     Private Function CheckRunning()
 
-        Dim p() As Process = Process.GetProcessesByName("Welvelia Enterprise Meter"), result As Object
+        Dim p() As Process = Process.GetProcessesByName("Welvelia Enterprise Meter")
 
-        If p.Length > 0 Then
-            result = True
-        Else
-            result = False
-        End If
-        Return result
+        Return p.Length > 0
     End Function
 End Class
