@@ -84,9 +84,8 @@ Public Class frmAddNewApp
             comm.Parameters.AddWithValue("@ParentAppNo", Trim(AppNo))
             comm.Parameters.AddWithValue("@UseOriginal", IIf(rdoOrig.Checked, "1", "0"))
             comm.Parameters.AddWithValue("@AppNo", Trim(Me.Tag))
-            Dim intresult As Long
             conn.Open()
-            intresult = comm.ExecuteScalar
+            comm.ExecuteScalar()
             conn.Close()
 
             If lblHours.Text <> "" Then
@@ -214,9 +213,8 @@ Public Class frmAddNewApp
         comm.Parameters.AddWithValue("@ProcName", procname)
         comm.Parameters.AddWithValue("@Lang", Lang)
         comm.Parameters.AddWithValue("@Ver", ver)
-        Dim intResult As Integer
         conn.Open()
-        intResult = comm.ExecuteNonQuery
+        comm.ExecuteNonQuery()
         conn.Close()
 
         ' This relies on the insert above leaving appno null on the copied rows. It stamps every
@@ -225,9 +223,8 @@ Public Class frmAddNewApp
         Dim conn2 As New SqlConnection(ConnectionString)
         Dim comm2 As New SqlCommand(Sql, conn2)
         comm2.Parameters.AddWithValue("@AppNo", parentappno)
-        Dim intResult2 As Integer
         conn2.Open()
-        intResult2 = comm2.ExecuteNonQuery
+        comm2.ExecuteNonQuery()
         conn2.Close()
 
 
@@ -241,9 +238,8 @@ Public Class frmAddNewApp
         comm3.Parameters.AddWithValue("@ProcName", procname)
         comm3.Parameters.AddWithValue("@Lang", Lang)
         comm3.Parameters.AddWithValue("@Ver", ver)
-        Dim intResult3 As Integer
         conn3.Open()
-        intResult3 = comm3.ExecuteNonQuery
+        comm3.ExecuteNonQuery()
         conn3.Close()
 
     End Sub

@@ -15,13 +15,12 @@ Public Class frmEditCostCentre
         cmdText = "update tblSysCostCentre set CostCentreName= @CostCentreName where RecordNo=@RecordNo"
 
 
-        Dim Result As Long
         Dim sqlConnection1 As New SqlConnection(ConnectionString)
         Dim cmd As New SqlCommand(cmdText, sqlConnection1)
         cmd.Parameters.AddWithValue("@CostCentreName", Trim(Me.txtCostCentre.Text))
         cmd.Parameters.AddWithValue("@RecordNo", Trim(Me.Tag))
         sqlConnection1.Open()
-        Result = cmd.ExecuteScalar()
+        cmd.ExecuteScalar()
         sqlConnection1.Close()
         ' Tag is cleared once the save finishes, so this instance no longer points at the cost
         ' centre.
@@ -52,8 +51,7 @@ Public Class frmEditCostCentre
         Dim cmd As New SqlCommand(cmdtext, sqlConnection1)
         cmd.Parameters.AddWithValue("@CostCentreRecordNo", CStr(Me.Tag))
         sqlConnection1.Open()
-        Dim Result As Integer
-        Result = cmd.ExecuteNonQuery()
+        cmd.ExecuteNonQuery()
         sqlConnection1.Close()
     End Sub
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click

@@ -71,7 +71,7 @@ Public Class frmFinalSetup
         ' CREATE below runs.
         Try
             SqlConn1.Open()
-            Dim intCreateIndex As Long = SqlCmd1.ExecuteScalar()
+            SqlCmd1.ExecuteScalar()
             SqlConn1.Close()
         Catch ex As Exception
             SqlConn1.Close()

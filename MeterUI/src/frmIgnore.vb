@@ -49,7 +49,6 @@ Public Class frmIgnore
 
     End Sub
     Private Sub DeleteUsage(ByVal procname As String)
-        Dim rowcount As Integer
         Dim strSQL As String = "Delete from tblUnregisteredUsage where ProcName=@ProcName"
         Dim cn As New SqlConnection(ConnectionString)
         Dim cmd As New SqlCommand(strSQL, cn)
@@ -58,7 +57,7 @@ Public Class frmIgnore
         'Run query and return number of rows effected
         Try
             cn.Open()
-            rowcount = cmd.ExecuteNonQuery()
+            cmd.ExecuteNonQuery()
         Finally
             cn.Close()
         End Try

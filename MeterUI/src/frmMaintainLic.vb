@@ -81,14 +81,13 @@ Public Class frmMaintainLic
         Dim str As String
         Dim command As SqlCommand
         Dim connection As SqlConnection
-        Dim records_deleted As Integer
         str = "Delete from tblLicenses where RecordNo=@RecordNo"
         connection = New SqlConnection(ConnectionString)
         command = New SqlCommand(str, connection)
         command.Parameters.AddWithValue("@RecordNo", LicNo)
         Try
             connection.Open()
-            records_deleted = command.ExecuteNonQuery()
+            command.ExecuteNonQuery()
         Finally
             connection.Close()
         End Try

@@ -12,7 +12,6 @@ Public Class frmNewLic
         Dim SQLExpression As String
         Dim myConnection2 As SqlClient.SqlConnection
         Dim myCommand2 As SqlClient.SqlCommand
-        Dim NewRecordNo As Long
         Dim strSQL As String
 
 
@@ -60,7 +59,7 @@ Public Class frmNewLic
 
             Try
                 myConnection2.Open()
-                NewRecordNo = myCommand2.ExecuteScalar()
+                myCommand2.ExecuteScalar()
             Finally
                 myConnection2.Close()
             End Try

@@ -49,7 +49,6 @@ Public Class frmOverLimit
         Dim sql As String
         Dim command As SqlCommand
         Dim conn As SqlConnection
-        Dim affectedRows As Integer
         ' Every row with this name is removed, so a workstation listed twice is deleted in one
         ' call.
         sql = "Delete from tblRegisteredUsage where workstationname=@WkstnName"
@@ -57,7 +56,7 @@ Public Class frmOverLimit
         command = New SqlCommand(sql, conn)
         command.Parameters.AddWithValue("@WkstnName", WkstnName)
         conn.Open()
-        affectedRows = command.ExecuteNonQuery
+        command.ExecuteNonQuery()
         conn.Close()
     End Sub
 

@@ -45,7 +45,6 @@ Partial Public Class frmSoftwareMetering
             Case Else
                 MsgResponse = MsgBox("Are you sure you wish to proceed and delete the selected applications and all usage data ?", vbYesNo, "Delete applications")
         End Select
-        Dim Cntr As Integer
         If MsgResponse = vbYes Then
             With lstRegApps
                 Dim sel As ListView.SelectedIndexCollection
@@ -89,7 +88,6 @@ Partial Public Class frmSoftwareMetering
 
         Dim conn As New SqlConnection(ConnectionString)
         Dim strSQL As String
-        Dim RecordCount As Integer
 
         Dim strLevel1 As String
         Dim licItem As ListViewItem
@@ -253,15 +251,13 @@ Partial Public Class frmSoftwareMetering
 
         Dim sSQL As String
         Dim sSQL2 As String
-        Dim cntr As Integer
-        Dim cntr2 As Integer
         sSQL = "Delete from tblSysCostCentre where RecordNo=@CostNo"
 
         Dim conn As New SqlConnection(ConnectionString)
         Dim cmd As SqlCommand = New SqlCommand(sSQL, conn)
         cmd.Parameters.AddWithValue("@CostNo", CostNo)
         conn.Open()
-        cntr = cmd.ExecuteNonQuery()
+        cmd.ExecuteNonQuery()
         conn.Close()
 
         sSQL2 = "Delete from tblSysUserCostCentreLink where CostCentreRecordNo=@CostNo"
@@ -270,7 +266,7 @@ Partial Public Class frmSoftwareMetering
         Dim cmd2 As SqlCommand = New SqlCommand(sSQL2, conn2)
         cmd2.Parameters.AddWithValue("@CostNo", CostNo)
         conn2.Open()
-        cntr2 = cmd2.ExecuteNonQuery()
+        cmd2.ExecuteNonQuery()
         conn2.Close()
     End Sub
 
@@ -355,7 +351,6 @@ Partial Public Class frmSoftwareMetering
 
         Dim sSQL As String
 
-        Dim cntr2 As Integer
         ' This keeps only over-used apps, where meter or audit count exceeds the licence count.
         ' For example, 5 licences, 7 metered and 3 audited stays, while 5, 4 and 5 is removed.
         sSQL = "delete from tblTempOverReport where (metercount <= liccount) and (Auditcount <= Liccount)"
@@ -363,7 +358,7 @@ Partial Public Class frmSoftwareMetering
         Dim conn2 As New SqlConnection(ConnectionString)
         Dim cmd2 As SqlCommand = New SqlCommand(sSQL, conn2)
         conn2.Open()
-        cntr2 = cmd2.ExecuteNonQuery()
+        cmd2.ExecuteNonQuery()
         conn2.Close()
 
         frmRptOver.ShowDialog()
@@ -390,13 +385,12 @@ Partial Public Class frmSoftwareMetering
         refresh_OverReport_TempTable()
         Dim sSQL As String
 
-        Dim cntr2 As Integer
         sSQL = "delete from tblTempOverReport where (metercount <= liccount) and (Auditcount <= Liccount)"
 
         Dim conn2 As New SqlConnection(ConnectionString)
         Dim cmd2 As SqlCommand = New SqlCommand(sSQL, conn2)
         conn2.Open()
-        cntr2 = cmd2.ExecuteNonQuery()
+        cmd2.ExecuteNonQuery()
         conn2.Close()
 
         frmRptOver.ShowDialog()
@@ -408,13 +402,12 @@ Partial Public Class frmSoftwareMetering
 
         Dim sSQL As String
 
-        Dim cntr2 As Integer
         sSQL = "delete from tblTempOverReport where (metercount <= liccount) and (Auditcount <= Liccount)"
 
         Dim conn2 As New SqlConnection(ConnectionString)
         Dim cmd2 As SqlCommand = New SqlCommand(sSQL, conn2)
         conn2.Open()
-        cntr2 = cmd2.ExecuteNonQuery()
+        cmd2.ExecuteNonQuery()
         conn2.Close()
 
         frmRptOver.ShowDialog()
@@ -430,7 +423,6 @@ Partial Public Class frmSoftwareMetering
 
         Dim sSQL As String
 
-        Dim cntr2 As Integer
         ' This keeps only apps with spare licences, where the licence count exceeds the meter or
         ' audit count. For example, 10 licences, 6 metered and 12 audited stays because 10 exceeds
         ' 6.
@@ -439,7 +431,7 @@ Partial Public Class frmSoftwareMetering
         Dim conn2 As New SqlConnection(ConnectionString)
         Dim cmd2 As SqlCommand = New SqlCommand(sSQL, conn2)
         conn2.Open()
-        cntr2 = cmd2.ExecuteNonQuery()
+        cmd2.ExecuteNonQuery()
         conn2.Close()
 
         frmRptSave.ShowDialog()
@@ -450,13 +442,12 @@ Partial Public Class frmSoftwareMetering
         refresh_OverReport_TempTable()
         Dim sSQL As String
 
-        Dim cntr2 As Integer
         sSQL = "delete from tblTempOverReport where (Liccount<=MeterCount) and (LicCount<=AuditCount)"
 
         Dim conn2 As New SqlConnection(ConnectionString)
         Dim cmd2 As SqlCommand = New SqlCommand(sSQL, conn2)
         conn2.Open()
-        cntr2 = cmd2.ExecuteNonQuery()
+        cmd2.ExecuteNonQuery()
         conn2.Close()
         frmRptSave.ShowDialog()
 
@@ -467,13 +458,12 @@ Partial Public Class frmSoftwareMetering
 
         Dim sSQL As String
 
-        Dim cntr2 As Integer
         sSQL = "delete from tblTempOverReport where (Liccount<=MeterCount) and (LicCount<=AuditCount)"
 
         Dim conn2 As New SqlConnection(ConnectionString)
         Dim cmd2 As SqlCommand = New SqlCommand(sSQL, conn2)
         conn2.Open()
-        cntr2 = cmd2.ExecuteNonQuery()
+        cmd2.ExecuteNonQuery()
         conn2.Close()
         frmRptSave.ShowDialog()
 
@@ -580,9 +570,6 @@ Partial Public Class frmSoftwareMetering
         Dim Auditcount As Long
         Dim MeterCount As Long
         Dim dr As SqlDataReader
-        Dim strLevel1 As String
-        Dim strLevel2 As String
-        Dim strLevel3 As String
         Dim conn As New SqlConnection(ConnectionString)
         ' Only top-level apps, whose ParentAppNo is empty or null, get a row.
         strsql = "select * from tblRegisteredApps where (parentAppno='' or parentappno is null)"
@@ -615,7 +602,6 @@ Partial Public Class frmSoftwareMetering
                 Dim conn2 As New SqlConnection(ConnectionString)
                 Dim sSQL2 As String
 
-                Dim cntr As Object
                 sSQL2 = "Insert into tblTempOverReport (Appname,LicCount,Metercount,AuditCount) Values (@Appname, @LicCount, @MeterCount, @AuditCount)"
 
                 Dim cmd As SqlCommand = New SqlCommand(sSQL2, conn2)
@@ -627,7 +613,7 @@ Partial Public Class frmSoftwareMetering
                 cmd.Parameters.AddWithValue("@AuditCount", CStr(Auditcount))
 
                 conn2.Open()
-                cntr = cmd.ExecuteNonQuery()
+                cmd.ExecuteNonQuery()
                 conn2.Close()
             Loop
 
