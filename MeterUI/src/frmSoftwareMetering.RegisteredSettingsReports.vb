@@ -165,20 +165,20 @@ Partial Public Class frmSoftwareMetering
         toClientPath = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\server", "FilePath", "") & "\Data\ToClient\"
         ' This write must come first because it passes False and so replaces any old Config.in.
         ' Every later line appends with True, and each line ends in CR LF.
-        My.Computer.FileSystem.WriteAllText(toClientPath & "Config.in", "ServerPath=" & My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\server", "UNCServerPath", "") & Chr(13) & Chr(10), False)
+        My.Computer.FileSystem.WriteAllText(toClientPath & "Config.in", "ServerPath=" & My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\server", "UNCServerPath", "") & vbCrLf, False)
         ' Concatenating a Boolean writes the text True or False, while the registry gets the same
         ' flag as a value.
-        My.Computer.FileSystem.WriteAllText(toClientPath & "Config.in", "MeterEnabled=" & chkMeter.Checked & Chr(13) & Chr(10), True)
+        My.Computer.FileSystem.WriteAllText(toClientPath & "Config.in", "MeterEnabled=" & chkMeter.Checked & vbCrLf, True)
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server", "MeterEnabled", chkMeter.Checked)
 
 
-        My.Computer.FileSystem.WriteAllText(toClientPath & "Config.in", "AuditEnabled=" & chkAudit.Checked & Chr(13) & Chr(10), True)
+        My.Computer.FileSystem.WriteAllText(toClientPath & "Config.in", "AuditEnabled=" & chkAudit.Checked & vbCrLf, True)
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server", "AuditEnabled", chkAudit.Checked)
-        My.Computer.FileSystem.WriteAllText(toClientPath & "Config.in", "AuditInterval=" & newValue.ToString & Chr(13) & Chr(10), True)
+        My.Computer.FileSystem.WriteAllText(toClientPath & "Config.in", "AuditInterval=" & newValue.ToString & vbCrLf, True)
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server", "AuditInterval", newValue)
         ' The upload interval is always 10 here, whatever the form shows, and it goes to the
         ' registry as a string.
-        My.Computer.FileSystem.WriteAllText(toClientPath & "Config.in", "UploadInterval=10" & Chr(13) & Chr(10), True)
+        My.Computer.FileSystem.WriteAllText(toClientPath & "Config.in", "UploadInterval=10" & vbCrLf, True)
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Welvelia\SoftMeter\Server", "UploadInterval", "10")
 
     End Sub
