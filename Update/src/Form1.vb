@@ -18,7 +18,7 @@ Public Class Form1
                 System.IO.File.Move(My.Application.Info.DirectoryPath & "\" & "New" & "_" & localname, My.Application.Info.DirectoryPath & "\" & localname)
             End If
 
-            Call Shell(My.Application.Info.DirectoryPath & "\" & localname, AppWinStyle.NormalFocus)
+            Call Shell(System.IO.Path.Combine(My.Application.Info.DirectoryPath, localname), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("Unable to perform upgrade. " & ex.Message)
         End Try
