@@ -26,7 +26,7 @@ Public Class UpdateTests
         Assert.Equal(File.ReadAllBytes(Path.Combine(build, "Welvelia Enterprise Meter.exe")), File.ReadAllBytes(Path.Combine(folder, "Welvelia Enterprise Meter.exe")))
         ' Mono names another mono process "mono-sgen", so the console is found by its command line;
         ' started from the folder above, it would end at once for want of Activation.dll
-        Dim isConsole As Func(Of String, Boolean) = Function(d) File.Exists(d & "/cmdline") AndAlso File.ReadAllText(d & "/cmdline").Contains(folder) AndAlso File.ReadAllText(d & "/cmdline").Contains("Welvelia Enterprise Meter.exe")
+        Dim isConsole As Func(Of String, Boolean) = Function(d) File.Exists(d & "/cmdline") AndAlso File.ReadAllText(d & "/cmdline") Like "*" & folder & "?Welvelia Enterprise Meter.exe*"
         Dim started As String() = {}
         For wait = 1 To 40
             started = Directory.GetDirectories("/proc").Where(Function(d) Char.IsDigit(Path.GetFileName(d)(0)) AndAlso isConsole(d)).ToArray()
